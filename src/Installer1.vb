@@ -88,8 +88,7 @@ Imports System.IO
 
                         Dim regAsmProc As New System.Diagnostics.Process
 
-                        ' Quoted because the ArcGIS install folder may contain spaces.
-                        regAsmProc.StartInfo.FileName = """" & sRegAsmCmd & """"
+                        regAsmProc.StartInfo.FileName = sRegAsmCmd
                         regAsmProc.StartInfo.Arguments = sArguments
 
                         regAsmProc.Start()

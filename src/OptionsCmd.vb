@@ -7,8 +7,6 @@ Imports ESRI.ArcGIS.ArcMapUI
 ''' Summary description for OptionsCmd.
 ''' </summary>
 <ComClass(OptionsCmd.ClassId, OptionsCmd.InterfaceId, OptionsCmd.EventsId)> _
-<Guid("919212a4-d057-4e78-b4bc-c0ed38109e8a")> _
-<ClassInterface(ClassInterfaceType.None)> _
 <ProgId("GCD.AboutCmd")> _
 Public NotInheritable Class OptionsCmd
     Inherits BaseCommand

@@ -1,0 +1,45 @@
+<TestFixture>
+Public Class InstallTests
+
+    Private Shared ReadOnly Commands As String() = {AboutCmd.ClassId, OptionsCmd.ClassId, OnlineHelpCmd.ClassId, GCDWebSiteCmd.ClassId, GCDForumCmd.ClassId, RequestDemoCmd.ClassId}
+
+    Private Shared Function Clsids(ByVal ParamArray ids As String()) As String()
+        Return ids.Select(Function(id) "{" & id & "}").ToArray()
+    End Function
+
+    <Test>
+    Public Sub J1_InstallFilesEveryClassInItsCategoryAndUninstallRemovesIt()
+        TestHost.Install()
+        Assert.That(ArcMapHost.Registered(MxCommands.CATID), [Is].SupersetOf(Clsids(Commands)))
+        Assert.That(ArcMapHost.Registered(MxCommandBars.CATID), Has.Member(Clsids(HelpMenu.ClassId)(0)))
+
+        ' Mono's installutil runs Install for /u too, so the uninstall is called as .NET's installutil does.
+        Dim installer As New Installer1()
+        installer.Uninstall(New Hashtable())
+        Assert.That(ArcMapHost.Registered(MxCommands.CATID), Has.None.AnyOf(Clsids(Commands)))
+        Assert.That(ArcMapHost.Registered(MxCommandBars.CATID), [Is].Empty)
+    End Sub
+
+    ''' <summary>An application that is not ArcMap.</summary>
+    Private Class OtherApplication
+        Implements ESRI.ArcGIS.Framework.IApplication
+    End Class
+
+    <Test>
+    Public Sub J2_HostCreatesTheRegisteredCommandsAndMenuEnabledInArcMap()
+        TestHost.Install()
+        Dim app As New MxApplication()
+        For Each sClsid As String In Clsids(Commands)
+            Dim cmd As BaseCommand = ArcMapHost.Create(sClsid)
+            cmd.OnCreate(app)
+            Assert.IsTrue(cmd.Enabled, cmd.Caption)
+        Next
+        Dim menu As BaseMenu = ArcMapHost.Create(Clsids(HelpMenu.ClassId)(0))
+        Assert.AreEqual("Help", menu.Caption)
+
+        Dim notArcMap As BaseCommand = New AboutCmd()
+        notArcMap.OnCreate(New OtherApplication())
+        Assert.IsFalse(notArcMap.Enabled)
+    End Sub
+
+End Class

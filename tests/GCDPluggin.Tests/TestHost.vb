@@ -1,0 +1,35 @@
+''' <summary>Runs the stand-in ArcGIS setup and installs the add-in as a user does (README).</summary>
+Module TestHost
+
+    Public ReadOnly Property RepoRoot() As String
+        Get
+            Dim dir As New DirectoryInfo(TestContext.CurrentContext.TestDirectory)
+            Do Until Directory.Exists(Path.Combine(dir.FullName, "stubs"))
+                dir = dir.Parent
+            Loop
+            Return dir.FullName
+        End Get
+    End Property
+
+    Public ReadOnly Property AddInPath() As String
+        Get
+            Return GetType(AboutCmd).Assembly.Location
+        End Get
+    End Property
+
+    Public Function Run(ByVal sExe As String, ByVal sArgs As String, Optional ByVal sFolder As String = "") As Integer
+        Dim info As New Diagnostics.ProcessStartInfo("mono", """" & sExe & """ " & sArgs) With {.UseShellExecute = False, .WorkingDirectory = sFolder}
+        info.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(info)
+            p.WaitForExit()
+            Return p.ExitCode
+        End Using
+    End Function
+
+    Public Sub Install()
+        Assert.AreEqual(0, Run(Path.Combine(RepoRoot, "stubs", "bin", "ArcMap.exe"), "--setup"))
+        ' Mono's installutil takes a path that starts with "/" for an option: give it the file name.
+        Assert.AreEqual(0, Run("/usr/lib/mono/4.5/installutil.exe", Path.GetFileName(AddInPath), Path.GetDirectoryName(AddInPath)))
+    End Sub
+
+End Module
