@@ -28,17 +28,12 @@ Imports CartoTools = ESRI.ArcGIS.CartographyTools
 ''' <summary>
 ''' A command that closes the current project
 ''' </summary>
-<Guid("910d74a3-a244-49e5-a367-bfdbb6b600c5"), _
-ProgId("GCD.CloseProjectCmd"), _
+<ProgId("GCD.CloseProjectCmd"), _
 ComClass(CloseProjectCmd.ClassId, CloseProjectCmd.InterfaceId, CloseProjectCmd.EventsId)> _
 Public NotInheritable Class CloseProjectCmd
     Inherits BaseCommand
 
 #Region "COM GUIDs"
-    ''' <summary>
-    ''' ClassId must stay equal to the Guid attribute on the class so ComClass and registration
-    ''' agree.
-    ''' </summary>
     Public Const ClassId As String = "910d74a3-a244-49e5-a367-bfdbb6b600c5"
     Public Const InterfaceId As String = "a64f7d24-afdd-4b1c-999f-123c4e9a7a59"
     Public Const EventsId As String = "4aa7984a-94eb-424c-8e08-c34d506fa415"
@@ -154,8 +149,7 @@ End Class
 ''' <summary>
 ''' A command that creates a new project.
 ''' </summary>
-<Guid("67bc55e5-1332-4718-aed6-40d6d9dca55e"), _
-ProgId("GCD.CreateNewProjectCmd"), _
+<ProgId("GCD.CreateNewProjectCmd"), _
 ComClass(CreateNewProjectCmd.ClassId, CreateNewProjectCmd.InterfaceId, CreateNewProjectCmd.EventsId)> _
 Public NotInheritable Class CreateNewProjectCmd
     Inherits BaseCommand

@@ -488,6 +488,102 @@ Partial Public Class ProjectDS
             Return Me.IsNull(Me.tableDEMSurvey.OriginalExtentBottomColumn)
         End Function
         
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetOriginalExtentBottomNull()
+            Me(Me.tableDEMSurvey.OriginalExtentBottomColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsOriginalExtentRightNull() As Boolean
+            Return Me.IsNull(Me.tableDEMSurvey.OriginalExtentRightColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetOriginalExtentRightNull()
+            Me(Me.tableDEMSurvey.OriginalExtentRightColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsOriginalExtentTopNull() As Boolean
+            Return Me.IsNull(Me.tableDEMSurvey.OriginalExtentTopColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetOriginalExtentTopNull()
+            Me(Me.tableDEMSurvey.OriginalExtentTopColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsOriginalSourceNull() As Boolean
+            Return Me.IsNull(Me.tableDEMSurvey.OriginalSourceColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetOriginalSourceNull()
+            Me(Me.tableDEMSurvey.OriginalSourceColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsOriginalComputerNull() As Boolean
+            Return Me.IsNull(Me.tableDEMSurvey.OriginalComputerColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetOriginalComputerNull()
+            Me(Me.tableDEMSurvey.OriginalComputerColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsOriginalCellSizeNull() As Boolean
+            Return Me.IsNull(Me.tableDEMSurvey.OriginalCellSizeColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetOriginalCellSizeNull()
+            Me(Me.tableDEMSurvey.OriginalCellSizeColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function GetAssociatedSurfaceRows() As AssociatedSurfaceRow()
+            If (Me.Table.ChildRelations("FK_DEMSurvey_AssociatedSurface") Is Nothing) Then
+                Return New AssociatedSurfaceRow(-1) {}
+            Else
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_DEMSurvey_AssociatedSurface")),AssociatedSurfaceRow())
+            End If
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function GetErrorSurfaceRows() As ErrorSurfaceRow()
+            If (Me.Table.ChildRelations("DEMSurvey_ErrorTable") Is Nothing) Then
+                Return New ErrorSurfaceRow(-1) {}
+            Else
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("DEMSurvey_ErrorTable")),ErrorSurfaceRow())
+            End If
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function GetReservoirAnalysisRows() As ReservoirAnalysisRow()
+            If (Me.Table.ChildRelations("FK_DEMSurvey_Reservoir") Is Nothing) Then
+                Return New ReservoirAnalysisRow(-1) {}
+            Else
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_DEMSurvey_Reservoir")),ReservoirAnalysisRow())
+            End If
+        End Function
+        
     End Class
     
     '''<summary>
@@ -577,6 +673,408 @@ Partial Public Class ProjectDS
                 Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_Project_DoDTable")),DoDTableRow())
             End If
         End Function
+        
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class AssociatedSurfaceRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tableAssociatedSurface As AssociatedSurfaceDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableAssociatedSurface = CType(Me.Table,AssociatedSurfaceDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AssociatedSurfaceID() As Integer
+            Get
+                Return CType(Me(Me.tableAssociatedSurface.AssociatedSurfaceIDColumn),Integer)
+            End Get
+            Set
+                Me(Me.tableAssociatedSurface.AssociatedSurfaceIDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DEMSurveyID() As Integer
+            Get
+                Return CType(Me(Me.tableAssociatedSurface.DEMSurveyIDColumn),Integer)
+            End Get
+            Set
+                Me(Me.tableAssociatedSurface.DEMSurveyIDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Name() As String
+            Get
+                Return CType(Me(Me.tableAssociatedSurface.NameColumn),String)
+            End Get
+            Set
+                Me(Me.tableAssociatedSurface.NameColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Source() As String
+            Get
+                Return CType(Me(Me.tableAssociatedSurface.SourceColumn),String)
+            End Get
+            Set
+                Me(Me.tableAssociatedSurface.SourceColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Type() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableAssociatedSurface.TypeColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Type' in table 'AssociatedSurface' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableAssociatedSurface.TypeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property OriginalSource() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableAssociatedSurface.OriginalSourceColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'OriginalSource' in table 'AssociatedSurface' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableAssociatedSurface.OriginalSourceColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DEMSurveyRow() As DEMSurveyRow
+            Get
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations("FK_DEMSurvey_AssociatedSurface")),DEMSurveyRow)
+            End Get
+            Set
+                Me.SetParentRow(value, Me.Table.ParentRelations("FK_DEMSurvey_AssociatedSurface"))
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsTypeNull() As Boolean
+            Return Me.IsNull(Me.tableAssociatedSurface.TypeColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetTypeNull()
+            Me(Me.tableAssociatedSurface.TypeColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsOriginalSourceNull() As Boolean
+            Return Me.IsNull(Me.tableAssociatedSurface.OriginalSourceColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetOriginalSourceNull()
+            Me(Me.tableAssociatedSurface.OriginalSourceColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class ErrorSurfaceRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tableErrorSurface As ErrorSurfaceDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableErrorSurface = CType(Me.Table,ErrorSurfaceDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ErrorSurfaceID() As Integer
+            Get
+                Return CType(Me(Me.tableErrorSurface.ErrorSurfaceIDColumn),Integer)
+            End Get
+            Set
+                Me(Me.tableErrorSurface.ErrorSurfaceIDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Name() As String
+            Get
+                Return CType(Me(Me.tableErrorSurface.NameColumn),String)
+            End Get
+            Set
+                Me(Me.tableErrorSurface.NameColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Type() As String
+            Get
+                Return CType(Me(Me.tableErrorSurface.TypeColumn),String)
+            End Get
+            Set
+                Me(Me.tableErrorSurface.TypeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Source() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableErrorSurface.SourceColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Source' in table 'ErrorSurface' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableErrorSurface.SourceColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DEMSurveyID() As Integer
+            Get
+                Return CType(Me(Me.tableErrorSurface.DEMSurveyIDColumn),Integer)
+            End Get
+            Set
+                Me(Me.tableErrorSurface.DEMSurveyIDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DEMSurveyRow() As DEMSurveyRow
+            Get
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations("DEMSurvey_ErrorTable")),DEMSurveyRow)
+            End Get
+            Set
+                Me.SetParentRow(value, Me.Table.ParentRelations("DEMSurvey_ErrorTable"))
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsSourceNull() As Boolean
+            Return Me.IsNull(Me.tableErrorSurface.SourceColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetSourceNull()
+            Me(Me.tableErrorSurface.SourceColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function GetMultiErrorPropertiesRows() As MultiErrorPropertiesRow()
+            If (Me.Table.ChildRelations("ErrorTable_MultiErrorProperties") Is Nothing) Then
+                Return New MultiErrorPropertiesRow(-1) {}
+            Else
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("ErrorTable_MultiErrorProperties")),MultiErrorPropertiesRow())
+            End If
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function GetFISInputsRows() As FISInputsRow()
+            If (Me.Table.ChildRelations("FK_ErrorTable_FISInputs") Is Nothing) Then
+                Return New FISInputsRow(-1) {}
+            Else
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_ErrorTable_FISInputs")),FISInputsRow())
+            End If
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function GetReservoirAnalysisRows() As ReservoirAnalysisRow()
+            If (Me.Table.ChildRelations("FK_ErrorTable_Reservoir") Is Nothing) Then
+                Return New ReservoirAnalysisRow(-1) {}
+            Else
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("FK_ErrorTable_Reservoir")),ReservoirAnalysisRow())
+            End If
+        End Function
+        
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class MultiErrorPropertiesRow
+        Inherits Global.System.Data.DataRow
+        
+        Private tableMultiErrorProperties As MultiErrorPropertiesDataTable
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableMultiErrorProperties = CType(Me.Table,MultiErrorPropertiesDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property MultiErrorID() As Integer
+            Get
+                Return CType(Me(Me.tableMultiErrorProperties.MultiErrorIDColumn),Integer)
+            End Get
+            Set
+                Me(Me.tableMultiErrorProperties.MultiErrorIDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Method() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableMultiErrorProperties.MethodColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Method' in table 'MultiErrorProperties' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableMultiErrorProperties.MethodColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property _Error() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableMultiErrorProperties.ErrorColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'Error' in table 'MultiErrorProperties' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableMultiErrorProperties.ErrorColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ErrorID() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableMultiErrorProperties.ErrorIDColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ErrorID' in table 'MultiErrorProperties' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableMultiErrorProperties.ErrorIDColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ErrorType() As String
+            Get
+                Try 
+                    Return CType(Me(Me.tableMultiErrorProperties.ErrorTypeColumn),String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'ErrorType' in table 'MultiErrorProperties' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableMultiErrorProperties.ErrorTypeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ErrorSurfaceRow() As ErrorSurfaceRow
+            Get
+                Return CType(Me.GetParentRow(Me.Table.ParentRelations("ErrorTable_MultiErrorProperties")),ErrorSurfaceRow)
+            End Get
+            Set
+                Me.SetParentRow(value, Me.Table.ParentRelations("ErrorTable_MultiErrorProperties"))
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsMethodNull() As Boolean
+            Return Me.IsNull(Me.tableMultiErrorProperties.MethodColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetMethodNull()
+            Me(Me.tableMultiErrorProperties.MethodColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function Is_ErrorNull() As Boolean
+            Return Me.IsNull(Me.tableMultiErrorProperties.ErrorColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub Set_ErrorNull()
+            Me(Me.tableMultiErrorProperties.ErrorColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsErrorIDNull() As Boolean
+            Return Me.IsNull(Me.tableMultiErrorProperties.ErrorIDColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetErrorIDNull()
+            Me(Me.tableMultiErrorProperties.ErrorIDColumn) = Global.System.Convert.DBNull
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function IsErrorTypeNull() As Boolean
+            Return Me.IsNull(Me.tableMultiErrorProperties.ErrorTypeColumn)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub SetErrorTypeNull()
+            Me(Me.tableMultiErrorProperties.ErrorTypeColumn) = Global.System.Convert.DBNull
+        End Sub
         
     End Class
     

@@ -16,7 +16,9 @@ Public Module ArcMapHost
             Return
         End If
         Application.EnableVisualStyles()
-        Application.Run(New MainForm(New MxApplication()))
+        Dim app As New MxApplication()
+        Application.Run(New MainForm(app))
+        app.Shutdown()
     End Sub
 
     ''' <summary>The CLSIDs ("{guid}") of the classes filed under a component category.</summary>
@@ -44,7 +46,33 @@ Public Module ArcMapHost
 
 End Module
 
-''' <summary>The application object handed to the add-in's commands.</summary>
+''' <summary>
+''' The application object handed to the add-in's commands. Creating it starts the extensions
+''' registered in MxExtension, as ArcMap does when it starts.
+''' </summary>
 Public Class MxApplication
     Implements ESRI.ArcGIS.Framework.IApplication, ESRI.ArcGIS.ArcMapUI.IMxApplication
+
+    Private ReadOnly m_extensions As New Dictionary(Of String, IExtension)(StringComparer.OrdinalIgnoreCase)
+
+    Public Sub New()
+        For Each sClsid As String In ArcMapHost.Registered(MxExtension.CATID)
+            Dim ext As IExtension = ArcMapHost.Create(sClsid)
+            m_extensions(sClsid) = ext
+            ext.Startup(Me)
+        Next
+    End Sub
+
+    Public Function FindExtensionByCLSID(ByVal uid As UID) As IExtension Implements ESRI.ArcGIS.Framework.IApplication.FindExtensionByCLSID
+        Dim ext As IExtension = Nothing
+        m_extensions.TryGetValue(uid.Value, ext)
+        Return ext
+    End Function
+
+    Public Sub Shutdown()
+        For Each ext As IExtension In m_extensions.Values
+            ext.Shutdown()
+        Next
+    End Sub
+
 End Class

@@ -108,4 +108,16 @@ Namespace ADF.CATIDs
         End Sub
     End Class
 
+    Public NotInheritable Class MxExtension
+        Public Const CATID As String = "{e6f1dd7f-3a19-4dee-9544-5b58cb51593c}"
+
+        Public Shared Sub Register(ByVal regKey As String)
+            CategoryRegistry.Register(regKey, CATID)
+        End Sub
+
+        Public Shared Sub Unregister(ByVal regKey As String)
+            CategoryRegistry.Unregister(regKey, CATID)
+        End Sub
+    End Class
+
 End Namespace

@@ -23,6 +23,9 @@ Public Class InstallTests
     ''' <summary>An application that is not ArcMap.</summary>
     Private Class OtherApplication
         Implements ESRI.ArcGIS.Framework.IApplication
+        Public Function FindExtensionByCLSID(ByVal uid As ESRI.ArcGIS.esriSystem.UID) As ESRI.ArcGIS.esriSystem.IExtension Implements ESRI.ArcGIS.Framework.IApplication.FindExtensionByCLSID
+            Return Nothing
+        End Function
     End Class
 
     <Test>

@@ -32,4 +32,33 @@ Module TestHost
         Assert.AreEqual(0, Run("/usr/lib/mono/4.5/installutil.exe", Path.GetFileName(AddInPath), Path.GetDirectoryName(AddInPath)))
     End Sub
 
+    ''' <summary>
+    ''' Runs an action that shows message boxes, closing each as it opens; returns their texts.
+    ''' </summary>
+    Public Function CloseMessages(ByVal act As Action) As List(Of String)
+        Dim lMessages As New List(Of String)
+        Using tmr As New Timer With {.Interval = 100}
+            AddHandler tmr.Tick, Sub()
+                                     For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                         If frm.Modal AndAlso frm.GetType().Assembly Is GetType(Form).Assembly Then
+                                             ' Mono's message box draws its text, held in a private field.
+                                             Dim text = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                             lMessages.Add(If(text Is Nothing, frm.Text, text.GetValue(frm)))
+                                             frm.Close()
+                                         End If
+                                     Next
+                                 End Sub
+            tmr.Start()
+            act()
+        End Using
+        Return lMessages
+    End Function
+
+    ''' <summary>A new empty folder for one test.</summary>
+    Public Function NewFolder() As String
+        Dim sFolder As String = Path.Combine(Path.GetTempPath(), "gcdtest_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(sFolder)
+        Return sFolder
+    End Function
+
 End Module
