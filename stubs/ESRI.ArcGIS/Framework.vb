@@ -26,6 +26,16 @@ Namespace esriSystem
         Public Property Value() As Object
     End Class
 
+    Public Enum esriUnits
+        esriUnknownUnits
+        esriFeet
+        esriMeters
+    End Enum
+
+    ''' <summary>Lets a long operation be cancelled; the stand-in never cancels.</summary>
+    Public Interface ITrackCancel
+    End Interface
+
     ''' <summary>An extension: ArcMap creates it at start and calls Startup with the application.</summary>
     Public Interface IExtension
         ReadOnly Property Name() As String

@@ -61,4 +61,23 @@ Module TestHost
         Return sFolder
     End Function
 
+    ''' <summary>
+    ''' Writes a raster as an ASCII grid: rows from the top, NoData -9999.
+    ''' </summary>
+    Public Function WriteGrid(ByVal sPath As String, ByVal fLeft As Double, ByVal fBottom As Double, ByVal fCellSize As Double, ByVal rows As Double()()) As String
+        Dim sb As New Text.StringBuilder
+        sb.AppendLine("ncols " & rows(0).Length).AppendLine("nrows " & rows.Length)
+        sb.AppendLine("xllcorner " & fLeft).AppendLine("yllcorner " & fBottom).AppendLine("cellsize " & fCellSize).AppendLine("NODATA_value -9999")
+        For Each row As Double() In rows
+            sb.AppendLine(String.Join(" ", row))
+        Next
+        File.WriteAllText(sPath, sb.ToString())
+        Return sPath
+    End Function
+
+    ''' <summary>The path of a file shipped in the tests' Data folder.</summary>
+    Public Function DataFile(ByVal sName As String) As String
+        Return Path.Combine(TestContext.CurrentContext.TestDirectory, "Data", sName)
+    End Function
+
 End Module

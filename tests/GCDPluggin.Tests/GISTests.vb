@@ -1,0 +1,99 @@
+Imports ESRI.ArcGIS.Geoprocessor
+Imports GCDPluggin.GISCode
+Imports GCDPluggin.GISCode.GISDataStructures
+Imports GCDPluggin.GISCode.GCD.Concurrency
+
+<TestFixture>
+Public Class GISTests
+
+    <Test>
+    Public Sub J12_OrthogonalExtentSnapsOutwardOnTheRoundedCellSize()
+        Dim fCell As Double = 2.0004, fLeft As Double = 103.7, fBottom As Double = 50.3, fRight As Double = 250.3, fTop As Double = 99.1
+        ConcurrencyManager.CreateOrthogonalityCellResolutionAndExtent(fCell, fLeft, fBottom, fRight, fTop)
+        Assert.AreEqual({2.0, 102.0, 50.0, 252.0, 100.0}, {fCell, fLeft, fBottom, fRight, fTop})
+    End Sub
+
+    <Test>
+    Public Sub J12_ConcurrentSurveysStayAndOthersAskTheGeoprocessorForTheSharedGrid()
+        Dim sFolder As String = TestHost.NewFolder()
+        Dim flat As Double()() = {New Double() {1, 1, 1}, New Double() {1, 1, 1}, New Double() {1, 1, 1}}
+        Dim sNew As String = TestHost.WriteGrid(Path.Combine(sFolder, "new.asc"), 0, 0, 1, flat)
+        Dim sOld As String = TestHost.WriteGrid(Path.Combine(sFolder, "old.asc"), 0, 0, 1, flat)
+        Dim sShifted As String = TestHost.WriteGrid(Path.Combine(sFolder, "shifted.asc"), 0.5, 1, 1, flat)
+
+        Dim input As New GCD.ChangeDetectionInput(sNew, sOld, "", "")
+        Dim nRuns As Integer = Geoprocessor.Runs.Count
+        ConcurrencyManager.CreateConcurrentRastersForChangeDetection(input)
+        Assert.AreEqual({sNew, sOld}, {input.NewSurveyPath, input.OldSurveyPath})
+        Assert.AreEqual(nRuns, Geoprocessor.Runs.Count)
+
+        input = New GCD.ChangeDetectionInput(sNew, sShifted, "", "")
+        Dim ex As Exception = Assert.Catch(Sub() ConcurrencyManager.CreateConcurrentRastersForChangeDetection(input))
+        Assert.AreEqual("An error occured while trying to create concurrent rasters", ex.Data("UIMessage"))
+        StringAssert.Contains("not licensed", ex.Message)
+        Dim run As GPRun = Geoprocessor.Runs.Last()
+        Assert.AreEqual("RasterCalculator", run.Tool.ToolName)
+        Assert.AreEqual("0 1 3 3", run.Environment("extent"))
+        Assert.AreEqual(1.0, run.Environment("cellSize"))
+        Assert.AreEqual(sNew, input.NewSurveyPath, "the inputs stay until the concurrent rasters are made")
+    End Sub
+
+    Private Shared Function DEM() As Raster
+        ' Falls one unit a column from 99.5 at the left edge of a 10 x 10 grid.
+        Dim rows As Double()() = Enumerable.Range(0, 10).Select(Function(r) Enumerable.Range(0, 10).Select(Function(c) 99.5 - c).ToArray()).ToArray()
+        Return New Raster(TestHost.WriteGrid(Path.Combine(TestHost.NewFolder(), "dem.asc"), 0, 0, 1, rows))
+    End Function
+
+    Private Shared Function Validate(ByVal sInCode As String, ByVal sOutCode As String) As List(Of ErrorHandling.GISException)
+        Dim lErrors As New List(Of ErrorHandling.GISException)
+        Dim points As New TopoPointsWithFlowPoints(TestHost.DataFile("topo.shp"), "Code", "BF", "TB", sInCode, sOutCode, 3, 1, 4)
+        points.Validate(lErrors, DEM())
+        Return lErrors
+    End Function
+
+    <Test>
+    Public Sub J13_TopoPointsWithFlowPointsValidateAgainstTheDEM()
+        Assert.IsEmpty(Validate("IN", "OUT"))
+        Dim points As New TopoPointsWithFlowPoints(TestHost.DataFile("topo.shp"), "Code", "BF", "TB", "IN", "OUT", 3, 1, 4)
+        Assert.AreEqual({1.5, 5.5, 98.5}, {points.InPoint.X, points.InPoint.Y, points.InPoint.Z})
+    End Sub
+
+    <Test>
+    Public Sub J13_InflowBelowOutflowOrAMissingFlowPointIsAnError()
+        Dim lErrors = Validate("OUT", "IN")
+        Assert.AreEqual(1, lErrors.Count)
+        Assert.AreEqual(ErrorHandling.GISException.ErrorTypes.Warning, lErrors(0).ErrorType)
+        StringAssert.Contains("lower elevation", lErrors(0).Message)
+
+        lErrors = Validate("IN", "GONE")
+        Assert.AreEqual(1, lErrors.Count)
+        Assert.AreEqual(ErrorHandling.GISException.ErrorTypes.CriticalError, lErrors(0).ErrorType)
+        Assert.AreEqual(0, lErrors(0).Data("flow point count"))
+    End Sub
+
+    <Test>
+    Public Sub J13_TooFewBankPointsAreCriticalAndFewerThanDesiredAWarning()
+        Dim lErrors As New List(Of ErrorHandling.GISException)
+        Assert.IsFalse(New TopoPoints(TestHost.DataFile("topo.shp"), "Code", "BF", "TB", 4, 2, 10).Validate(lErrors, DEM()))
+        Assert.AreEqual({ErrorHandling.GISException.ErrorTypes.CriticalError, ErrorHandling.GISException.ErrorTypes.CriticalError, ErrorHandling.GISException.ErrorTypes.Warning}, lErrors.Select(Function(e) e.ErrorType))
+    End Sub
+
+    <Test>
+    Public Sub J14_WrapperRunsItsToolAndReportsEmptyArgumentsAndToolErrors()
+        Dim sIn As String = TestHost.DataFile("topo.shp")
+        Dim sOut As String = Path.Combine(TestHost.NewFolder(), "clip.shp")
+        GP.Analysis.Analysis.Clip_analysis(sIn, sIn, sOut)
+        Dim clip = CType(Geoprocessor.Runs.Last().Tool, ESRI.ArcGIS.AnalysisTools.Clip)
+        Assert.AreEqual({sIn, sIn, sOut}, {clip.in_features, clip.clip_features, clip.out_feature_class})
+
+        Dim nRuns As Integer = Geoprocessor.Runs.Count
+        Assert.Throws(Of Exception)(Sub() GP.Analysis.Analysis.Clip_analysis("", sIn, sOut))
+        Assert.AreEqual(nRuns, Geoprocessor.Runs.Count)
+
+        Dim ex As Exception = Assert.Catch(Sub() GP.Analysis.Analysis.Clip_analysis(sIn & ".missing", sIn, sOut))
+        Assert.AreEqual(sIn & ".missing", ex.Data("sInFeatures"))
+        Assert.AreEqual(sOut, ex.Data("sOutFeatures"))
+        StringAssert.Contains("does not exist", ex.Message)
+    End Sub
+
+End Class
