@@ -47,6 +47,7 @@ Public Class GCDExtension
     End Property
 
     Public Sub Startup(ByRef initializationData As Object) Implements IExtension.Startup
+        ProjectManager.ArcMapManager = New ArcMapManager(initializationData)
         If Not String.IsNullOrEmpty(My.Settings.CurrentProjectName) AndAlso IO.File.Exists(My.Settings.CurrentProjectName) Then
             ProjectManager.Load(My.Settings.CurrentProjectName)
         End If

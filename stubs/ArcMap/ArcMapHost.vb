@@ -47,15 +47,21 @@ Public Module ArcMapHost
 End Module
 
 ''' <summary>
-''' The application object handed to the add-in's commands. Creating it starts the extensions
-''' registered in MxExtension, as ArcMap does when it starts.
+''' The application object handed to the add-in's commands; it is also ArcMap's document and status
+''' bar. Creating it starts the extensions registered in MxExtension, as ArcMap does when it starts.
 ''' </summary>
 Public Class MxApplication
-    Implements ESRI.ArcGIS.Framework.IApplication, ESRI.ArcGIS.ArcMapUI.IMxApplication
+    Implements IApplication, IMxApplication, IDocument, IMxDocument, IStatusBar
 
     Private ReadOnly m_extensions As New Dictionary(Of String, IExtension)(StringComparer.OrdinalIgnoreCase)
+    Private ReadOnly m_map As New Map()
+    Private m_sStatus As String = ""
+
+    ''' <summary>Raised when the add-in shows a message on the status bar.</summary>
+    Public Event StatusChanged(ByVal sMessage As String)
 
     Public Sub New()
+        m_extensions("esriEditor.Editor") = New HostEditor()
         For Each sClsid As String In ArcMapHost.Registered(MxExtension.CATID)
             Dim ext As IExtension = ArcMapHost.Create(sClsid)
             m_extensions(sClsid) = ext
@@ -63,16 +69,91 @@ Public Class MxApplication
         Next
     End Sub
 
-    Public Function FindExtensionByCLSID(ByVal uid As UID) As IExtension Implements ESRI.ArcGIS.Framework.IApplication.FindExtensionByCLSID
+    Public Function FindExtensionByCLSID(ByVal uid As UID) As IExtension Implements IApplication.FindExtensionByCLSID
         Dim ext As IExtension = Nothing
         m_extensions.TryGetValue(uid.Value, ext)
         Return ext
     End Function
+
+    Public ReadOnly Property StatusBar() As IStatusBar Implements IApplication.StatusBar
+        Get
+            Return Me
+        End Get
+    End Property
+
+    Public ReadOnly Property Document() As IDocument Implements IApplication.Document
+        Get
+            Return Me
+        End Get
+    End Property
+
+    Public ReadOnly Property FocusMap() As ESRI.ArcGIS.Carto.IMap Implements IMxDocument.FocusMap
+        Get
+            Return m_map
+        End Get
+    End Property
+
+    ''' <summary>The map's layers, by name.</summary>
+    Public ReadOnly Property Layers() As ComponentModel.BindingList(Of String)
+        Get
+            Return m_map.LayerNames
+        End Get
+    End Property
+
+    Public Property Message(ByVal pane As Integer) As String Implements IStatusBar.Message
+        Get
+            Return m_sStatus
+        End Get
+        Set(ByVal value As String)
+            m_sStatus = value
+            RaiseEvent StatusChanged(value)
+        End Set
+    End Property
 
     Public Sub Shutdown()
         For Each ext As IExtension In m_extensions.Values
             ext.Shutdown()
         Next
     End Sub
+
+    ''' <summary>The map: a list of layers, in meters.</summary>
+    Private Class Map
+        Implements ESRI.ArcGIS.Carto.IMap
+
+        Public ReadOnly LayerNames As New ComponentModel.BindingList(Of String)
+
+        Public Sub AddLayer(ByVal pLayer As ESRI.ArcGIS.Carto.ILayer) Implements ESRI.ArcGIS.Carto.IMap.AddLayer
+            LayerNames.Insert(0, pLayer.Name)
+        End Sub
+
+        Public ReadOnly Property MapUnits() As esriUnits Implements ESRI.ArcGIS.Carto.IMap.MapUnits
+            Get
+                Return esriUnits.esriMeters
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>ArcMap's editor; this host does no editing, so it is never in an edit session.</summary>
+    Private Class HostEditor
+        Implements IExtension, ESRI.ArcGIS.Editor.IEditor
+
+        Public ReadOnly Property Name() As String Implements IExtension.Name
+            Get
+                Return "Editor"
+            End Get
+        End Property
+
+        Public ReadOnly Property EditState() As ESRI.ArcGIS.Editor.esriEditState Implements ESRI.ArcGIS.Editor.IEditor.EditState
+            Get
+                Return ESRI.ArcGIS.Editor.esriEditState.esriStateNotEditing
+            End Get
+        End Property
+
+        Public Sub Startup(ByRef initializationData As Object) Implements IExtension.Startup
+        End Sub
+
+        Public Sub Shutdown() Implements IExtension.Shutdown
+        End Sub
+    End Class
 
 End Class

@@ -6,8 +6,8 @@ Public Class MainForm
     Private ReadOnly m_application As MxApplication
     Private ReadOnly m_buttons As New Dictionary(Of ToolStripItem, BaseCommand)
     Private WithEvents m_timer As New Timer With {.Interval = 250}
-    Friend ReadOnly Layers As New ListBox With {.Dock = DockStyle.Fill, .IntegralHeight = False}
-    Friend ReadOnly Status As New ToolStripStatusLabel With {.Spring = True, .TextAlign = ContentAlignment.MiddleLeft}
+    Private ReadOnly Layers As New ListBox With {.Dock = DockStyle.Fill, .IntegralHeight = False}
+    Private ReadOnly Status As New ToolStripStatusLabel With {.Spring = True, .TextAlign = ContentAlignment.MiddleLeft}
 
     Public Sub New(ByVal app As MxApplication)
         m_application = app
@@ -17,6 +17,11 @@ Public Class MainForm
         Dim toolbar As New ToolStrip()
         Dim statusBar As New StatusStrip()
         statusBar.Items.Add(Status)
+        Layers.DataSource = app.Layers
+        AddHandler app.StatusChanged, Sub(sMessage)
+                                          Status.Text = sMessage
+                                          statusBar.Refresh()
+                                      End Sub
         Controls.Add(Layers)
         Controls.Add(New Label With {.Text = "Layers", .Dock = DockStyle.Top})
         Controls.Add(toolbar)

@@ -1,5 +1,5 @@
 ' Stand-in for ArcGIS Desktop's application interfaces (ESRI.ArcGIS.Framework, ESRI.ArcGIS.ArcMapUI,
-' ESRI.ArcGIS.esriSystem).
+' ESRI.ArcGIS.esriSystem, ESRI.ArcGIS.Carto, ESRI.ArcGIS.Editor).
 ' ArcMap.exe in stubs/ArcMap implements them. Not the real library.
 Namespace Framework
 
@@ -7,6 +7,17 @@ Namespace Framework
     Public Interface IApplication
         ''' <summary>The started extension whose CLSID is uid.Value ("{guid}"), else Nothing.</summary>
         Function FindExtensionByCLSID(ByVal uid As esriSystem.UID) As esriSystem.IExtension
+        ReadOnly Property StatusBar() As IStatusBar
+        ReadOnly Property Document() As IDocument
+    End Interface
+
+    Public Interface IStatusBar
+        ''' <summary>The text of a pane of the status bar; pane 0 is the main one.</summary>
+        Property Message(ByVal pane As Integer) As String
+    End Interface
+
+    ''' <summary>The open document; in ArcMap it is also an IMxDocument.</summary>
+    Public Interface IDocument
     End Interface
 
 End Namespace
@@ -15,6 +26,10 @@ Namespace ArcMapUI
 
     ''' <summary>Marks the application as ArcMap.</summary>
     Public Interface IMxApplication
+    End Interface
+
+    Public Interface IMxDocument
+        ReadOnly Property FocusMap() As Carto.IMap
     End Interface
 
 End Namespace
@@ -32,6 +47,60 @@ Namespace esriSystem
         esriMeters
     End Enum
 
+    Public Enum esriExtensionState
+        esriESEnabled
+        esriESDisabled
+        esriESUnavailable
+    End Enum
+
+    ''' <summary>Whether an extension is turned on.</summary>
+    Public Interface IExtensionConfig
+        Property State() As esriExtensionState
+    End Interface
+
+    ''' <summary>
+    ''' The licensed extensions of ArcGIS. Here it knows one, "Spatial Analyst", and it is
+    ''' unavailable, always: it is not licensed and cannot be turned on.
+    ''' </summary>
+    Public Class ExtensionManager
+
+        Public Function FindExtension(ByVal nameOrID As Object) As IExtension
+            If "Spatial Analyst".Equals(nameOrID) Then Return New UnlicensedExtension(CStr(nameOrID))
+            Return Nothing
+        End Function
+
+        Private Class UnlicensedExtension
+            Implements IExtension, IExtensionConfig
+
+            Private ReadOnly m_sName As String
+
+            Public Sub New(ByVal sName As String)
+                m_sName = sName
+            End Sub
+
+            Public ReadOnly Property Name() As String Implements IExtension.Name
+                Get
+                    Return m_sName
+                End Get
+            End Property
+
+            Public Property State() As esriExtensionState Implements IExtensionConfig.State
+                Get
+                    Return esriExtensionState.esriESUnavailable
+                End Get
+                Set(ByVal value As esriExtensionState)
+                End Set
+            End Property
+
+            Public Sub Startup(ByRef initializationData As Object) Implements IExtension.Startup
+            End Sub
+
+            Public Sub Shutdown() Implements IExtension.Shutdown
+            End Sub
+        End Class
+
+    End Class
+
     ''' <summary>Lets a long operation be cancelled; the stand-in never cancels.</summary>
     Public Interface ITrackCancel
     End Interface
@@ -41,6 +110,54 @@ Namespace esriSystem
         ReadOnly Property Name() As String
         Sub Startup(ByRef initializationData As Object)
         Sub Shutdown()
+    End Interface
+
+End Namespace
+
+Namespace Carto
+
+    Public Interface ILayer
+        Property Name() As String
+    End Interface
+
+    Public Interface IRasterLayer
+        Inherits ILayer
+        Sub CreateFromFilePath(ByVal sPath As String)
+        ReadOnly Property FilePath() As String
+    End Interface
+
+    ''' <summary>A raster layer: the raster's path and a name.</summary>
+    Public Class RasterLayer
+        Implements IRasterLayer
+
+        Public Property Name() As String Implements ILayer.Name
+        Public ReadOnly Property FilePath() As String Implements IRasterLayer.FilePath
+
+        Public Sub CreateFromFilePath(ByVal sPath As String) Implements IRasterLayer.CreateFromFilePath
+            If Not IO.File.Exists(sPath) Then Throw New IO.FileNotFoundException("The raster does not exist.", sPath)
+            _FilePath = sPath
+            Name = IO.Path.GetFileNameWithoutExtension(sPath)
+        End Sub
+    End Class
+
+    ''' <summary>A map: its layers and its units.</summary>
+    Public Interface IMap
+        Sub AddLayer(ByVal pLayer As ILayer)
+        ReadOnly Property MapUnits() As esriSystem.esriUnits
+    End Interface
+
+End Namespace
+
+Namespace Editor
+
+    Public Enum esriEditState
+        esriStateNotEditing
+        esriStateEditing
+    End Enum
+
+    ''' <summary>ArcMap's editor, found with FindExtensionByCLSID and the UID "esriEditor.Editor".</summary>
+    Public Interface IEditor
+        ReadOnly Property EditState() As esriEditState
     End Interface
 
 End Namespace

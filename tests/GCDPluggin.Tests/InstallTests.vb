@@ -26,6 +26,8 @@ Public Class InstallTests
         Public Function FindExtensionByCLSID(ByVal uid As ESRI.ArcGIS.esriSystem.UID) As ESRI.ArcGIS.esriSystem.IExtension Implements ESRI.ArcGIS.Framework.IApplication.FindExtensionByCLSID
             Return Nothing
         End Function
+        Public ReadOnly Property StatusBar As ESRI.ArcGIS.Framework.IStatusBar Implements ESRI.ArcGIS.Framework.IApplication.StatusBar
+        Public ReadOnly Property Document As ESRI.ArcGIS.Framework.IDocument Implements ESRI.ArcGIS.Framework.IApplication.Document
     End Class
 
     <Test>

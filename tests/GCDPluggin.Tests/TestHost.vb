@@ -33,14 +33,15 @@ Module TestHost
     End Sub
 
     ''' <summary>
-    ''' Runs an action that shows message boxes, closing each as it opens; returns their texts.
+    ''' Runs an action that shows message boxes (or other modal forms), closing each as it opens;
+    ''' returns their texts.
     ''' </summary>
     Public Function CloseMessages(ByVal act As Action) As List(Of String)
         Dim lMessages As New List(Of String)
         Using tmr As New Timer With {.Interval = 100}
             AddHandler tmr.Tick, Sub()
                                      For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                         If frm.Modal AndAlso frm.GetType().Assembly Is GetType(Form).Assembly Then
+                                         If frm.Modal Then
                                              ' Mono's message box draws its text, held in a private field.
                                              Dim text = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                              lMessages.Add(If(text Is Nothing, frm.Text, text.GetValue(frm)))

@@ -18,6 +18,7 @@ Public Class Raster
     Protected m_fNoData As Double
     Protected m_bHasNoData As Boolean
     Protected m_eLinearUnits As ESRI.ArcGIS.esriSystem.esriUnits
+    Private m_sProjection As String
 
     Public Sub New(ByVal sFullPath As String, Optional ByVal sDriver As String = "")
         m_sFullPath = sFullPath
@@ -33,7 +34,8 @@ Public Class Raster
             Dim nSuccess As Integer
             m_fNoData = GDAL.GDALGetRasterNoDataValue(GDAL.GDALGetRasterBand(hDS, 1), nSuccess)
             m_bHasNoData = (nSuccess <> 0)
-            m_eLinearUnits = GetLinearUnits(Runtime.InteropServices.Marshal.PtrToStringAnsi(GDAL.GDALGetProjectionRef(hDS)))
+            m_sProjection = Runtime.InteropServices.Marshal.PtrToStringAnsi(GDAL.GDALGetProjectionRef(hDS))
+            m_eLinearUnits = GetLinearUnits(m_sProjection)
         Finally
             GDAL.GDALClose(hDS)
         End Try
@@ -156,6 +158,33 @@ Public Class Raster
             GDAL.GDALClose(hDS)
         End Try
     End Function
+
+    ''' <summary>
+    ''' The cell values, row by row from the top; NoData cells are NaN.
+    ''' </summary>
+    Public Function ReadValues() As Double()
+        Dim values(m_nRows * m_nColumns - 1) As Double
+        Dim hDS As IntPtr = GDAL.Open(FullPath)
+        Try
+            If GDAL.GDALRasterIO(GDAL.GDALGetRasterBand(hDS, 1), GDAL.GF_Read, 0, 0, m_nColumns, m_nRows, values, m_nColumns, m_nRows, GDAL.GDT_Float64, 0, 0) <> 0 Then
+                Throw New Exception("Unable to read the raster " & FullPath & ". " & GDAL.LastError())
+            End If
+        Finally
+            GDAL.GDALClose(hDS)
+        End Try
+        If m_bHasNoData Then
+            For i As Integer = 0 To values.Length - 1
+                If values(i) = m_fNoData Then values(i) = Double.NaN
+            Next
+        End If
+        Return values
+    End Function
+
+    ''' <summary>Gives a new dataset this raster's grid and coordinate system.</summary>
+    Friend Sub CopyGridTo(ByVal hDS As IntPtr)
+        GDAL.GDALSetGeoTransform(hDS, New Double() {m_fLeft, m_fCellSize, 0, m_fTop, 0, -m_fCellSize})
+        GDAL.GDALSetProjection(hDS, m_sProjection)
+    End Sub
 
     Public Shared Function Exists(ByVal sFullPath As String) As Boolean
         Return IO.File.Exists(sFullPath) OrElse IO.Directory.Exists(sFullPath)

@@ -7,11 +7,47 @@ Public Class ProjectManager
 
     Private Shared m_ds As ProjectDS
     Private Shared m_sFilePath As String
+    Private Shared m_fisds As FISLibrary
+    Private Shared m_surveyds As SurveyTypes
+
+    ''' <summary>Adds the project's layers to ArcMap's map; set when the GCD extension starts.</summary>
+    Public Shared Property ArcMapManager() As ArcMapManager
 
     ''' <summary>The current project, or Nothing when no project is open.</summary>
     Public Shared ReadOnly Property ds() As ProjectDS
         Get
             Return m_ds
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The FIS library, read from the file that My.Settings.FISLibraryXML names; empty when it names none.
+    ''' </summary>
+    Public Shared ReadOnly Property fisds() As FISLibrary
+        Get
+            If m_fisds Is Nothing Then
+                m_fisds = New FISLibrary
+                If Not String.IsNullOrEmpty(My.Settings.FISLibraryXML) Then m_fisds.ReadXml(My.Settings.FISLibraryXML)
+            End If
+            Return m_fisds
+        End Get
+    End Property
+
+    ''' <summary>The survey methods, read from SurveyTypes.xml beside this assembly.</summary>
+    Public Shared ReadOnly Property surveyds() As SurveyTypes
+        Get
+            If m_surveyds Is Nothing Then
+                m_surveyds = New SurveyTypes
+                m_surveyds.ReadXml(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(SurveyTypes).Assembly.Location), "SurveyTypes.xml"))
+            End If
+            Return m_surveyds
+        End Get
+    End Property
+
+    ''' <summary>Where the current project's outputs go.</summary>
+    Public Shared ReadOnly Property OutputManager() As OutputManager
+        Get
+            Return New OutputManager(m_ds.Project(0).OutputDirectory)
         End Get
     End Property
 
