@@ -62,8 +62,13 @@ Public Class GCDExtension
         End Get
     End Property
 
+    ''' <summary>The command of the change detection panel; it sets itself here when it is created.</summary>
+    Public Property DoDPanel() As DoDPanelCmd
+
+    ''' <summary>Closes the project and hides the change detection panel.</summary>
     Public Sub CloseCurrentProject()
         ProjectManager.Close()
+        If DoDPanel IsNot Nothing Then DoDPanel.Visible = False
     End Sub
 
 End Class

@@ -51,10 +51,11 @@ End Module
 ''' bar. Creating it starts the extensions registered in MxExtension, as ArcMap does when it starts.
 ''' </summary>
 Public Class MxApplication
-    Implements IApplication, IMxApplication, IDocument, IMxDocument, IStatusBar
+    Implements IApplication, IMxApplication, IDocument, IMxDocument, IStatusBar, IDockableWindowManager
 
     Private ReadOnly m_extensions As New Dictionary(Of String, IExtension)(StringComparer.OrdinalIgnoreCase)
     Private ReadOnly m_map As New Map()
+    Private ReadOnly m_windows As New Dictionary(Of String, DockableWindow)(StringComparer.OrdinalIgnoreCase)
     Private m_sStatus As String = ""
 
     ''' <summary>Raised when the add-in shows a message on the status bar.</summary>
@@ -67,7 +68,25 @@ Public Class MxApplication
             m_extensions(sClsid) = ext
             ext.Startup(Me)
         Next
+        For Each sClsid As String In ArcMapHost.Registered(MxDockableWindows.CATID)
+            Dim windowDef As IDockableWindowDef = ArcMapHost.Create(sClsid)
+            windowDef.OnCreate(Me)
+            m_windows(sClsid) = New DockableWindow(windowDef)
+        Next
     End Sub
+
+    Public Function GetDockableWindow(ByVal uid As UID) As IDockableWindow Implements IDockableWindowManager.GetDockableWindow
+        Dim window As DockableWindow = Nothing
+        m_windows.TryGetValue(uid.Value, window)
+        Return window
+    End Function
+
+    ''' <summary>The controls of the dockable windows, for the main window to dock.</summary>
+    Public ReadOnly Property DockableControls() As IEnumerable(Of Control)
+        Get
+            Return m_windows.Values.Select(Function(w) w.Control)
+        End Get
+    End Property
 
     Public Function FindExtensionByCLSID(ByVal uid As UID) As IExtension Implements IApplication.FindExtensionByCLSID
         Dim ext As IExtension = Nothing
@@ -131,6 +150,29 @@ Public Class MxApplication
                 Return esriUnits.esriMeters
             End Get
         End Property
+    End Class
+
+    ''' <summary>A dockable window: its definition is its control, shown or hidden.</summary>
+    Private Class DockableWindow
+        Implements IDockableWindow
+
+        Public ReadOnly Control As Control
+        Private m_bVisible As Boolean
+
+        Public Sub New(ByVal windowDef As IDockableWindowDef)
+            Control = windowDef
+            Control.Dock = DockStyle.Right
+            Control.Visible = False
+        End Sub
+
+        Public Sub Show(ByVal bShow As Boolean) Implements IDockableWindow.Show
+            m_bVisible = bShow
+            Control.Visible = bShow
+        End Sub
+
+        Public Function IsVisible() As Boolean Implements IDockableWindow.IsVisible
+            Return m_bVisible
+        End Function
     End Class
 
     ''' <summary>ArcMap's editor; this host does no editing, so it is never in an edit session.</summary>

@@ -23,6 +23,9 @@ Public Class MainForm
                                           statusBar.Refresh()
                                       End Sub
         Controls.Add(Layers)
+        For Each window As Control In app.DockableControls
+            Controls.Add(window)
+        Next
         Controls.Add(New Label With {.Text = "Layers", .Dock = DockStyle.Top})
         Controls.Add(toolbar)
         Controls.Add(menus)

@@ -120,4 +120,16 @@ Namespace ADF.CATIDs
         End Sub
     End Class
 
+    Public NotInheritable Class MxDockableWindows
+        Public Const CATID As String = "{b167e505-82f7-417f-816a-42849e6b70c9}"
+
+        Public Shared Sub Register(ByVal regKey As String)
+            CategoryRegistry.Register(regKey, CATID)
+        End Sub
+
+        Public Shared Sub Unregister(ByVal regKey As String)
+            CategoryRegistry.Unregister(regKey, CATID)
+        End Sub
+    End Class
+
 End Namespace

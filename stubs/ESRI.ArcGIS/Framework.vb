@@ -16,6 +16,27 @@ Namespace Framework
         Property Message(ByVal pane As Integer) As String
     End Interface
 
+    ''' <summary>
+    ''' The definition of a dockable window that an add-in registers in MxDockableWindows: ArcMap
+    ''' creates it, calls OnCreate with the application and docks it (here the class is the window's
+    ''' control itself), hidden.
+    ''' </summary>
+    Public Interface IDockableWindowDef
+        Sub OnCreate(ByVal hook As Object)
+        ReadOnly Property Caption() As String
+        ReadOnly Property Name() As String
+    End Interface
+
+    ''' <summary>ArcMap's dockable windows, found by the CLSID of their definition.</summary>
+    Public Interface IDockableWindowManager
+        Function GetDockableWindow(ByVal uid As esriSystem.UID) As IDockableWindow
+    End Interface
+
+    Public Interface IDockableWindow
+        Sub Show(ByVal bShow As Boolean)
+        Function IsVisible() As Boolean
+    End Interface
+
     ''' <summary>The open document; in ArcMap it is also an IMxDocument.</summary>
     Public Interface IDocument
     End Interface

@@ -12,5 +12,20 @@ Public Class FileSystem
         Return New String(sText.Where(Function(c) Char.IsLetterOrDigit(c) OrElse c = "_"c).ToArray())
     End Function
 
+    ''' <summary>
+    ''' A path in the folder for a file that does not exist yet: the name made safe, with a number
+    ''' added when a file of that name is there, and the extension.
+    ''' </summary>
+    Public Shared Function GetNewSafeFileName(ByVal sFolder As String, ByVal sName As String, ByVal sExtension As String) As String
+        Dim sSafe As String = RemoveDangerousCharacters(sName)
+        Dim sPath As String = IO.Path.Combine(sFolder, sSafe & "." & sExtension)
+        Dim n As Integer = 0
+        Do While IO.File.Exists(sPath)
+            n += 1
+            sPath = IO.Path.Combine(sFolder, sSafe & n.ToString & "." & sExtension)
+        Loop
+        Return sPath
+    End Function
+
 End Class
 End Namespace

@@ -14,9 +14,18 @@ Public Class ArcMapManager
 
     ''' <summary>Adds an error surface's raster to the map, named after the error surface.</summary>
     Public Sub AddErrSurface(ByVal errRow As ProjectDS.ErrorSurfaceRow)
+        AddRaster(errRow.Source, errRow.DEMSurveyRow.Name & " - " & errRow.Name)
+    End Sub
+
+    ''' <summary>Adds a DoD raster to the map under the name given.</summary>
+    Public Sub AddDoD(ByVal sPath As String, ByVal sName As String)
+        AddRaster(sPath, sName)
+    End Sub
+
+    Private Sub AddRaster(ByVal sPath As String, ByVal sName As String)
         Dim pLayer As IRasterLayer = New RasterLayer
-        pLayer.CreateFromFilePath(errRow.Source)
-        pLayer.Name = errRow.DEMSurveyRow.Name & " - " & errRow.Name
+        pLayer.CreateFromFilePath(sPath)
+        pLayer.Name = sName
         Dim pMxDoc As ESRI.ArcGIS.ArcMapUI.IMxDocument = m_pArcMap.Document
         pMxDoc.FocusMap.AddLayer(pLayer)
     End Sub

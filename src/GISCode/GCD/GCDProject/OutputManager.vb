@@ -21,5 +21,14 @@ Public Class OutputManager
         Return IO.Path.Combine(sFolder, sError & ".tif")
     End Function
 
+    ''' <summary>
+    ''' &lt;output folder&gt;\Analyses\CD\&lt;new survey&gt;_&lt;old survey&gt;, made if it is not there.
+    ''' </summary>
+    Public Function ChangeDetectionFolder(ByVal sNewSurveyName As String, ByVal sOldSurveyName As String) As String
+        Dim sFolder As String = IO.Path.Combine(m_sOutputDirectory, "Analyses", "CD", FileSystem.FileSystem.RemoveDangerousCharacters(sNewSurveyName & "_" & sOldSurveyName))
+        IO.Directory.CreateDirectory(sFolder)
+        Return sFolder
+    End Function
+
 End Class
 End Namespace
