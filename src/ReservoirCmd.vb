@@ -6,12 +6,10 @@ Imports ESRI.ArcGIS.ArcMapUI
 Imports System.Diagnostics
 
 ''' <summary>
-''' The Guid here must equal ClassId, because registration builds the CLSID key from
-''' registerType.GUID, which comes from this attribute.
+''' ComClass gives the class ClassId as its GUID, and registration builds the CLSID key from
+''' registerType.GUID.
 ''' </summary>
-<Guid("128fdbca-5210-4f3a-8798-8472b67ed9f3"), _
-ClassInterface(ClassInterfaceType.None), _
-ComClass(ReservoirCmd.ClassId, ReservoirCmd.InterfaceId, ReservoirCmd.EventsId), _
+<ComClass(ReservoirCmd.ClassId, ReservoirCmd.InterfaceId, ReservoirCmd.EventsId), _
 ProgId("GCD.ReservoirCmd")> _
 Public NotInheritable Class ReservoirCmd
     Inherits ESRI.ArcGIS.ADF.BaseClasses.BaseCommand

@@ -30,5 +30,14 @@ Public Class OutputManager
         Return sFolder
     End Function
 
+    ''' <summary>
+    ''' &lt;output folder&gt;\Analyses\Reservoir\&lt;survey&gt;_&lt;water surface&gt;, made if it is not there.
+    ''' </summary>
+    Public Function ReservoirFolder(ByVal sSurveyName As String, ByVal sWaterSurfaceName As String) As String
+        Dim sFolder As String = IO.Path.Combine(m_sOutputDirectory, "Analyses", "Reservoir", FileSystem.FileSystem.RemoveDangerousCharacters(sSurveyName & "_" & sWaterSurfaceName))
+        IO.Directory.CreateDirectory(sFolder)
+        Return sFolder
+    End Function
+
 End Class
 End Namespace
