@@ -1,5 +1,5 @@
 ' Stand-in for ArcGIS Desktop's application interfaces (ESRI.ArcGIS.Framework, ESRI.ArcGIS.ArcMapUI,
-' ESRI.ArcGIS.esriSystem, ESRI.ArcGIS.Carto, ESRI.ArcGIS.Editor).
+' ESRI.ArcGIS.esriSystem, ESRI.ArcGIS.Carto, ESRI.ArcGIS.Editor, ESRI.ArcGIS.ProductCode).
 ' ArcMap.exe in stubs/ArcMap implements them. Not the real library.
 Namespace Framework
 
@@ -54,6 +54,12 @@ Namespace ArcMapUI
     End Interface
 
 End Namespace
+
+''' <summary>The ArcGIS products that a program can run under.</summary>
+Public Enum ProductCode
+    esriProductCodeEngine
+    esriProductCodeDesktop
+End Enum
 
 Namespace esriSystem
 
@@ -159,6 +165,19 @@ Namespace Carto
             _FilePath = sPath
             Name = IO.Path.GetFileNameWithoutExtension(sPath)
         End Sub
+    End Class
+
+    Public Interface IFeatureLayer
+        Inherits ILayer
+        Property FeatureClass() As Geodatabase.IFeatureClass
+    End Interface
+
+    ''' <summary>A feature layer: a feature class and a name.</summary>
+    Public Class FeatureLayer
+        Implements IFeatureLayer
+
+        Public Property Name() As String Implements ILayer.Name
+        Public Property FeatureClass() As Geodatabase.IFeatureClass Implements IFeatureLayer.FeatureClass
     End Class
 
     ''' <summary>A map: its layers and its units.</summary>

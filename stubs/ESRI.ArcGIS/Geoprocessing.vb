@@ -255,6 +255,35 @@ Namespace DataManagementTools
         Public Property out_feature_class() As Object
     End Class
 
+    Public Class MakeFeatureLayer
+        Inherits DataManagementTool
+        Public Property in_features() As Object
+        Public Property out_layer() As Object
+    End Class
+
+    Public Class SelectLayerByAttribute
+        Inherits DataManagementTool
+        Public Property in_layer_or_view() As Object
+        Public Property selection_type() As Object
+        Public Property where_clause() As Object
+    End Class
+
+    Public Class CalculateField
+        Inherits DataManagementTool
+        Public Property in_table() As Object
+        Public Property field() As Object
+        Public Property expression() As Object
+        Public Property expression_type() As Object
+        Public Property code_block() As Object
+    End Class
+
+    Public Class AddField
+        Inherits DataManagementTool
+        Public Property in_table() As Object
+        Public Property field_name() As Object
+        Public Property field_type() As Object
+    End Class
+
 End Namespace
 
 Namespace SpatialAnalystTools
@@ -272,6 +301,29 @@ Namespace SpatialAnalystTools
         Inherits SpatialAnalystTool
         Public Property expression() As Object
         Public Property output_raster() As Object
+    End Class
+
+    Public Class Hillshade
+        Inherits SpatialAnalystTool
+        Public Property in_raster() As Object
+        Public Property out_raster() As Object
+    End Class
+
+    Public Class Slope
+        Inherits SpatialAnalystTool
+        Public Property in_raster() As Object
+        Public Property out_raster() As Object
+        Public Property output_measurement() As Object
+    End Class
+
+    Public Class PointDensity
+        Inherits SpatialAnalystTool
+        Public Property in_point_features() As Object
+        Public Property population_field() As Object
+        Public Property out_raster() As Object
+        Public Property cell_size() As Object
+        Public Property neighborhood() As Object
+        Public Property area_unit_scale_factor() As Object
     End Class
 
 End Namespace

@@ -27,5 +27,16 @@ Public Class FileSystem
         Return sPath
     End Function
 
+    ''' <summary>
+    ''' A path shortened to at most nLength characters for a message: the start and the file name
+    ''' with "..." between them.
+    ''' </summary>
+    Public Shared Function TrimFilename(ByVal sPath As String, ByVal nLength As Integer) As String
+        If sPath.Length <= nLength Then Return sPath
+        Dim sName As String = IO.Path.GetFileName(sPath)
+        Dim nStart As Integer = Math.Max(0, nLength - sName.Length - 3)
+        Return (sPath.Substring(0, nStart) & "..." & sName).Substring(0, Math.Min(nLength, nStart + 3 + sName.Length))
+    End Function
+
 End Class
 End Namespace

@@ -6,6 +6,8 @@ Namespace GISCode.GCD
 ''' </summary>
 Public Class StatsDataClass
 
+    Private m_RawHistogram As List(Of Double())
+    Private m_ThresholdedHistogram As List(Of Double())
     Private m_Raw As Double()
     Private m_Thresholded As Double()
 
@@ -13,21 +15,37 @@ Public Class StatsDataClass
     Public m_fErrorVolumeOfDeposition As Double
 
     Public Sub New(ByVal sRawHistogram As String, ByVal sThresholdedHistogram As String)
-        m_Raw = ReadTotals(sRawHistogram)
-        m_Thresholded = ReadTotals(sThresholdedHistogram)
+        m_RawHistogram = ReadHistogram(sRawHistogram)
+        m_ThresholdedHistogram = ReadHistogram(sThresholdedHistogram)
+        m_Raw = Totals(m_RawHistogram)
+        m_Thresholded = Totals(m_ThresholdedHistogram)
     End Sub
 
-    ''' <summary>The sums of the columns Area Erosion, Area Deposition, Volume Erosion, Volume Deposition.</summary>
-    Private Shared Function ReadTotals(ByVal sHistogram As String) As Double()
-        Dim totals(3) As Double
-        For Each sLine As String In IO.File.ReadAllLines(sHistogram).Skip(1)
-            Dim sValues As String() = sLine.Split(","c)
-            For n As Integer = 0 To 3
-                totals(n) += Double.Parse(sValues(n + 1), Globalization.CultureInfo.InvariantCulture)
-            Next
-        Next
-        Return totals
+    ''' <summary>
+    ''' The bins of a histogram: elevation change, area of erosion, area of deposition, volume of
+    ''' erosion, volume of deposition.
+    ''' </summary>
+    Private Shared Function ReadHistogram(ByVal sHistogram As String) As List(Of Double())
+        Return IO.File.ReadAllLines(sHistogram).Skip(1).Where(Function(sLine) sLine.Contains(",")) _
+            .Select(Function(sLine) sLine.Split(","c).Select(Function(sValue) Double.Parse(sValue, Globalization.CultureInfo.InvariantCulture)).ToArray()).ToList()
     End Function
+
+    ''' <summary>The sums of the areas and volumes of erosion and deposition.</summary>
+    Private Shared Function Totals(ByVal bins As List(Of Double())) As Double()
+        Return Enumerable.Range(1, 4).Select(Function(n) bins.Sum(Function(bin) bin(n))).ToArray()
+    End Function
+
+    Public ReadOnly Property RawHistogram() As List(Of Double())
+        Get
+            Return m_RawHistogram
+        End Get
+    End Property
+
+    Public ReadOnly Property ThresholdedHistogram() As List(Of Double())
+        Get
+            Return m_ThresholdedHistogram
+        End Get
+    End Property
 
 #Region "Areas and volumes"
     Public ReadOnly Property TotalAreaOfErosionRaw() As Double
@@ -181,6 +199,20 @@ Public Class StatsDataClass
         End Get
     End Property
 #End Region
+
+    ''' <summary>Writes the totals as elements for the console caller's results.</summary>
+    Public Sub OutputSelmeLioResults(ByVal xmlResults As Xml.XmlTextWriter)
+        For Each item As KeyValuePair(Of String, Double) In New Dictionary(Of String, Double) From { _
+            {"area_erosion_raw", TotalAreaOfErosionRaw}, {"area_erosion_thresholded", TotalAreaOfErosionThresholded}, _
+            {"area_deposition_raw", TotalAreaOfDepositionRaw}, {"area_deposition_thresholded", TotalAreaOfDepositionThresholded}, _
+            {"volume_erosion_raw", TotalVolumeOfErosionRaw}, {"volume_erosion_thresholded", TotalVolumeOfErosionThresholded}, _
+            {"volume_deposition_raw", TotalVolumeOfDepositionRaw}, {"volume_deposition_thresholded", TotalVolumeOfDepositionThresholded}, _
+            {"volume_difference_raw", TotalRawVolumeOfDifference}, {"volume_difference_thresholded", TotalThresholdedVolumeOfDifference}, _
+            {"net_volume_difference_raw", TotalRawNetVolumeDifference}, {"net_volume_difference_thresholded", TotalThresholdedNetVolumeDifference}, _
+            {"error_volume_erosion", ErrorVolumeOfErosion}, {"error_volume_deposition", ErrorVolumeOfDeposition}}
+            xmlResults.WriteElementString(item.Key, item.Value.ToString(Globalization.CultureInfo.InvariantCulture))
+        Next
+    End Sub
 
 End Class
 End Namespace

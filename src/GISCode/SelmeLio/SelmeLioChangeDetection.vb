@@ -524,7 +524,7 @@ Public Class SelmeLioChangeDetection
             dod.CalculatePropogatedDoD(gcdNewDEM.Source, gcdOldDEM.Source, newError.Source, oldError.Source, sDoDPropErrorPath, sRawPropErrorPath, sHistogramRawPropError, sHistogramThreshPropError)
 
             ' GCD v5 DoD table
-            Dim rowPropagateDoDTable As ProjectDS.DoDTableRow = m_gcdProject.DoDTable.AddDoDTableRow(sChgDetName, gcdNewDEM.Name, gcdOldDEM.Name, "", GCDProject.ProjectManager.ds.Project.First)
+            Dim rowPropagateDoDTable As ProjectDS.DoDTableRow = m_gcdProject.DoDTable.AddDoDTableRow(sChgDetName, gcdNewDEM.Name, gcdOldDEM.Name, "", gcdProjectRow)
 
             ' Uncertainty properties
             Dim sPropDODName As String = "PropoagatedError_" & gcdNewDEM.Name & "_" & gcdOldDEM.Name

@@ -1,0 +1,85 @@
+Imports System.Xml
+Imports GCDPluggin.GISCode.GCD
+Imports GCDPluggin.GISCode.GISDataStructures
+Imports GCDPluggin.GISCode.SelmeLio
+
+<TestFixture>
+Public Class SelmeLioTests
+
+    Private Shared Function Parse(ByVal sChangeDetection As String) As SelmeLioChangeDetection
+        Dim doc As New XmlDocument
+        doc.LoadXml(sChangeDetection.Replace("FIS", TestHost.DataFile("slopedensity.fis")))
+        Return New SelmeLioChangeDetection(doc.DocumentElement, Nothing)
+    End Function
+
+    <Test>
+    Public Sub J15_ChangeDetectionNodeIsRead()
+        Dim cd = Parse("<change_detection calculate='true'><error fis='FIS'><input type='Slope'/><input type='pointdensity'/></error>" &
+                       "<dod type='probabilistic' threshold='0.9' spatialcoherence='5'/>" &
+                       "<budget_segregations><s mask='channel'/><s mask='Tier1ChannelUnits'/></budget_segregations></change_detection>")
+        Assert.IsTrue(cd.Calculate)
+        Assert.AreEqual(TestHost.DataFile("slopedensity.fis"), cd.FISRuleSetFile)
+        Assert.AreEqual({FISInputTypes.Slope, FISInputTypes.PointDensity}, cd.FISInputs)
+        Assert.AreEqual({DoDTypes.Probablistic, 0.9, 5}, {cd.DoDType, cd.Threshold, cd.SpatialCoherenceFilter})
+        Assert.AreEqual({BudgetSegregationTypes.Channel, BudgetSegregationTypes.Tier1ChannelUnits}, cd.BudgetSegregationTypes)
+    End Sub
+
+    <Test>
+    Public Sub J15_BadValuesFallBackAndMissingFISSettingsThrow()
+        Dim cd = Parse("<change_detection calculate='maybe'><error fis='FIS'><input type='slope'/></error>" &
+                       "<dod type='minimumlevelofdetection' threshold='1.5' spatialcoherence='-3'/></change_detection>")
+        Assert.IsFalse(cd.Calculate)
+        Assert.AreEqual({DoDTypes.Probablistic, 0.95, 0}, {cd.DoDType, cd.Threshold, cd.SpatialCoherenceFilter})
+
+        StringAssert.Contains("FIS attribute", Assert.Catch(Sub() Parse("<change_detection><error/></change_detection>")).Message)
+        StringAssert.Contains("no FIS rules", Assert.Catch(Sub() Parse("<change_detection><error fis='FIS'/></change_detection>")).Message)
+    End Sub
+
+    <Test>
+    Public Sub J15_FISErrorFromSlopeAndPointDensity()
+        Dim sFolder As String = TestHost.NewFolder()
+        Dim inputs As New Dictionary(Of String, String) From {
+            {"Slope", TestHost.WriteGrid(Path.Combine(sFolder, "slope.asc"), 0, 0, 1, {New Double() {5, 50, -9999}})},
+            {"PointDensity", TestHost.WriteGrid(Path.Combine(sFolder, "density.asc"), 0, 0, 1, {New Double() {2, 0.2, 2}})}}
+        Dim fis As New FISRuleSet
+        fis.parseFile(TestHost.DataFile("slopedensity.fis"))
+        SelmeLioErrorCalculation.CreateFISError(fis, inputs, Path.Combine(sFolder, "fis.tif"))
+        ' Flat and dense: only rule 1 (Small, centroid 0.1); steep and sparse: only rule 3 (Large, 0.5).
+        Assert.That(New Raster(Path.Combine(sFolder, "fis.tif")).ReadValues(), [Is].EqualTo({0.1, 0.5, Double.NaN}).Within(0.001))
+    End Sub
+
+    <Test>
+    Public Sub J15_BudgetOfEachClassOfTheMask()
+        Dim sFolder As String = TestHost.NewFolder()
+        Dim budget As New BudgetSegregation.BudgetClass With {.Mask = TestHost.DataFile("masks.shp"), .Field = "Method", .DoDName = "dod",
+            .DODSource = TestHost.WriteGrid(Path.Combine(sFolder, "dod.asc"), 0, 0, 1, {New Double() {-1, 0.5, 2, -0.25}, New Double() {0.5, -0.5, 1, -9999}})}
+        Dim sb As New Text.StringBuilder
+        Using xml As New XmlTextWriter(New StringWriter(sb))
+            xml.WriteStartElement("budget")
+            budget.CalculateBudget("", sFolder, 0, 0, xml)
+            xml.WriteEndElement()
+        End Using
+        Assert.AreEqual({"""Total Station"",2,2,1.5,1", """RTK GPS"",1,2,0.25,3"}, File.ReadAllLines(Path.Combine(sFolder, "BudgetSegregation.csv")).Skip(1))
+        StringAssert.Contains("<class name=""RTK GPS""><area_erosion>1</area_erosion>", sb.ToString())
+    End Sub
+
+    <Test>
+    Public Sub J15_VolumetricErrorAndCharts()
+        Dim sFolder As String = TestHost.NewFolder()
+        Dim sDoD As String = TestHost.WriteGrid(Path.Combine(sFolder, "dod.asc"), 0, 0, 2, {New Double() {-1, -9999, 2}, New Double() {0.5, -9999, -9999}, New Double() {-9999, -0.3, -9999}})
+        Dim sError As String = TestHost.WriteGrid(Path.Combine(sFolder, "err.asc"), 0, 0, 2, {New Double() {0.2, 0.2, 0.2}, New Double() {0.2, 0.2, 0.2}, New Double() {0.2, 0.4, 0.2}})
+        ' Erosion (0.2 + 0.4) and deposition (0.2 + 0.2) times the cell area of 4.
+        Dim volError As New VolumetricError(sDoD, sError, 2)
+        Assert.AreEqual({2.4, 1.6}, {volError.PMTotalVolumeOfErosion, volError.PMTotalVolumeOfDeposition}.Select(Function(f) Math.Round(f, 6)))
+
+        Dim sHistogram As String = Path.Combine(sFolder, "h.csv")
+        File.WriteAllText(sHistogram, "Elevation Change,Area Erosion,Area Deposition,Volume Erosion,Volume Deposition" & vbLf & "-0.5,4,0,2,0" & vbLf & "0.5,0,2,0,1" & vbLf)
+        Dim sArea As String = Path.Combine(sFolder, "area.png")
+        Call New DoDHistogramViewerClass().ExportCharts(New StatsDataClass(sHistogram, sHistogram), ESRI.ArcGIS.esriSystem.esriUnits.esriMeters, sArea, Path.Combine(sFolder, "volume.png"), 640, 480)
+        Using chart As Drawing.Image = Drawing.Image.FromFile(sArea)
+            Assert.AreEqual({640, 480}, {chart.Width, chart.Height})
+        End Using
+        Assert.IsTrue(File.Exists(Path.Combine(sFolder, "volume.png")))
+    End Sub
+
+End Class
