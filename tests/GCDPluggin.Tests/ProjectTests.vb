@@ -9,6 +9,7 @@ Public Class ProjectTests
     Public Sub StartArcMap()
         TestHost.Install()
         m_app = New MxApplication()
+        ProjectManager.Close()
     End Sub
 
     <TearDown>

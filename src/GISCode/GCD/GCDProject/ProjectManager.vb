@@ -8,6 +8,7 @@ Public Class ProjectManager
     Private Shared m_ds As ProjectDS
     Private Shared m_sFilePath As String
     Private Shared m_fisds As FISLibrary
+    Private Shared m_sFISLibraryXML As String
     Private Shared m_surveyds As SurveyTypes
 
     ''' <summary>Adds the project's layers to ArcMap's map; set when the GCD extension starts.</summary>
@@ -21,13 +22,15 @@ Public Class ProjectManager
     End Property
 
     ''' <summary>
-    ''' The FIS library, read from the file that My.Settings.FISLibraryXML names; empty when it names none.
+    ''' The FIS library, read from the file that My.Settings.FISLibraryXML names (again when the
+    ''' setting changes); empty when it names none.
     ''' </summary>
     Public Shared ReadOnly Property fisds() As FISLibrary
         Get
-            If m_fisds Is Nothing Then
+            If m_fisds Is Nothing OrElse m_sFISLibraryXML <> My.Settings.FISLibraryXML Then
                 m_fisds = New FISLibrary
-                If Not String.IsNullOrEmpty(My.Settings.FISLibraryXML) Then m_fisds.ReadXml(My.Settings.FISLibraryXML)
+                m_sFISLibraryXML = My.Settings.FISLibraryXML
+                If Not String.IsNullOrEmpty(m_sFISLibraryXML) Then m_fisds.ReadXml(m_sFISLibraryXML)
             End If
             Return m_fisds
         End Get
