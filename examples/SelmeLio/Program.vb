@@ -12,6 +12,9 @@ Module Program
             Console.WriteLine("SelmeLio.exe <change detection XML> <new visit folder> <old visit folder> <output folder>")
             Return 2
         End If
+        For i As Integer = 1 To 3
+            args(i) = Path.GetFullPath(args(i))
+        Next
         Directory.CreateDirectory(args(3))
         Dim nResult As Integer = 0
         Using xmlResults As New XmlTextWriter(Path.Combine(args(3), "results.xml"), Text.Encoding.UTF8), xmlLog As New XmlTextWriter(Path.Combine(args(3), "log.xml"), Text.Encoding.UTF8)

@@ -154,6 +154,7 @@ Namespace DataSourcesFile
 
         Private m_dataset As IntPtr
         Friend ReadOnly Layer As IntPtr
+        Friend ReadOnly Path As String
         ' The attribute fields as OGR has them now: names and OGRFieldType codes, by OGR field index.
         Private m_fieldNames As String()
         Friend FieldTypes As Integer()
@@ -164,6 +165,7 @@ Namespace DataSourcesFile
 
         Public Sub New(ByVal path As String)
             If Not IO.File.Exists(path) Then Throw New IO.FileNotFoundException("The shapefile does not exist: " & path, path)
+            Me.Path = path
             Dim flags As Integer = Ogr.GDAL_OF_VECTOR Or Ogr.GDAL_OF_VERBOSE_ERROR
             If IsWritable(path) AndAlso IsWritable(IO.Path.ChangeExtension(path, ".dbf")) Then flags = flags Or Ogr.GDAL_OF_UPDATE
             Ogr.CPLErrorReset()

@@ -14,28 +14,24 @@ Public Class GISTests
     End Sub
 
     <Test>
-    Public Sub J12_ConcurrentSurveysStayAndOthersAskTheGeoprocessorForTheSharedGrid()
+    Public Sub J12_ConcurrentSurveysStayAndOthersAreResampledOntoTheSharedGrid()
         Dim sFolder As String = TestHost.NewFolder()
-        Dim flat As Double()() = {New Double() {1, 1, 1}, New Double() {1, 1, 1}, New Double() {1, 1, 1}}
-        Dim sNew As String = TestHost.WriteGrid(Path.Combine(sFolder, "new.asc"), 0, 0, 1, flat)
-        Dim sOld As String = TestHost.WriteGrid(Path.Combine(sFolder, "old.asc"), 0, 0, 1, flat)
-        Dim sShifted As String = TestHost.WriteGrid(Path.Combine(sFolder, "shifted.asc"), 0.5, 1, 1, flat)
+        Dim rows As Double()() = {New Double() {1, 2, 3}, New Double() {4, 5, 6}, New Double() {7, 8, 9}}
+        Dim sNew As String = TestHost.WriteGrid(Path.Combine(sFolder, "new.asc"), 0, 0, 1, rows)
+        Dim sOld As String = TestHost.WriteGrid(Path.Combine(sFolder, "old.asc"), 0, 0, 1, rows)
+        Dim sShifted As String = TestHost.WriteGrid(Path.Combine(sFolder, "shifted.asc"), 0.25, 1, 1, rows)
 
         Dim input As New GCD.ChangeDetectionInput(sNew, sOld, "", "")
-        Dim nRuns As Integer = Geoprocessor.Runs.Count
         ConcurrencyManager.CreateConcurrentRastersForChangeDetection(input)
         Assert.AreEqual({sNew, sOld}, {input.NewSurveyPath, input.OldSurveyPath})
-        Assert.AreEqual(nRuns, Geoprocessor.Runs.Count)
 
+        ' The shared extent, 0.25 1 3 3, snaps outward to 0 1 3 3: each cell takes the value of the cell it falls in.
         input = New GCD.ChangeDetectionInput(sNew, sShifted, "", "")
-        Dim ex As Exception = Assert.Catch(Sub() ConcurrencyManager.CreateConcurrentRastersForChangeDetection(input))
-        Assert.AreEqual("An error occured while trying to create concurrent rasters", ex.Data("UIMessage"))
-        StringAssert.Contains("not licensed", ex.Message)
-        Dim run As GPRun = Geoprocessor.Runs.Last()
-        Assert.AreEqual("RasterCalculator", run.Tool.ToolName)
-        Assert.AreEqual("0 1 3 3", run.Environment("extent"))
-        Assert.AreEqual(1.0, run.Environment("cellSize"))
-        Assert.AreEqual(sNew, input.NewSurveyPath, "the inputs stay until the concurrent rasters are made")
+        ConcurrencyManager.CreateConcurrentRastersForChangeDetection(input)
+        Dim gOld As New RasterGDAL(input.OldSurveyPath, -1, "")
+        Assert.AreEqual({0.0, 1.0, 3.0, 3.0, 1.0}, {gOld.Left, gOld.Bottom, gOld.Right, gOld.Top, gOld.CellSize})
+        Assert.AreEqual({4.0, 5.0, 6.0, 7.0, 8.0, 9.0}, gOld.ReadValues())
+        Assert.AreEqual({1.0, 2.0, 3.0, 4.0, 5.0, 6.0}, New Raster(input.NewSurveyPath).ReadValues())
     End Sub
 
     Private Shared Function DEM() As Raster
@@ -82,9 +78,16 @@ Public Class GISTests
     Public Sub J14_WrapperRunsItsToolAndReportsEmptyArgumentsAndToolErrors()
         Dim sIn As String = TestHost.DataFile("topo.shp")
         Dim sOut As String = Path.Combine(TestHost.NewFolder(), "clip.shp")
-        GP.Analysis.Analysis.Clip_analysis(sIn, sIn, sOut)
-        Dim clip = CType(Geoprocessor.Runs.Last().Tool, ESRI.ArcGIS.AnalysisTools.Clip)
-        Assert.AreEqual({sIn, sIn, sOut}, {clip.in_features, clip.clip_features, clip.out_feature_class})
+        GP.Analysis.Analysis.Clip_analysis(sIn, TestHost.DataFile("masks.shp"), sOut)
+        Dim gClip As New VectorDataSource(sOut)
+        Dim cursor = gClip.FeatureClass.Search(Nothing, False)
+        Dim lPoints As New List(Of String)
+        Dim feature = cursor.NextFeature()
+        Do Until feature Is Nothing
+            lPoints.Add(feature.Value(gClip.FeatureClass.FindField("Code")) & " " & CType(feature.Shape, ESRI.ArcGIS.Geometry.IPoint).X)
+            feature = cursor.NextFeature()
+        Loop
+        Assert.AreEqual({"BF 2.5", "BF 4.5"}, lPoints)
 
         Dim nRuns As Integer = Geoprocessor.Runs.Count
         Assert.Throws(Of Exception)(Sub() GP.Analysis.Analysis.Clip_analysis("", sIn, sOut))

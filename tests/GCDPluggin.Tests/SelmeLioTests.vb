@@ -1,6 +1,7 @@
 Imports System.Xml
 Imports GCDPluggin.GISCode.GCD
 Imports GCDPluggin.GISCode.GISDataStructures
+Imports GCDPluggin.GISCode.RBTConsole
 Imports GCDPluggin.GISCode.SelmeLio
 
 <TestFixture>
@@ -33,6 +34,45 @@ Public Class SelmeLioTests
 
         StringAssert.Contains("FIS attribute", Assert.Catch(Sub() Parse("<change_detection><error/></change_detection>")).Message)
         StringAssert.Contains("no FIS rules", Assert.Catch(Sub() Parse("<change_detection><error fis='FIS'/></change_detection>")).Message)
+    End Sub
+
+    ''' <summary>A visit: a flat DEM at 10 with its changes (dz by row and column), the shipped points and polygons.</summary>
+    Private Shared Function CreateVisit(ByVal sFolder As String, ByVal sName As String, ByVal fLeft As Double, ByVal dz As Func(Of Integer, Integer, Double)) As Visit
+        Dim rows As Double()() = Enumerable.Range(0, 10).Select(Function(r) Enumerable.Range(0, 10).Select(Function(c) 10 + dz(r, c)).ToArray()).ToArray()
+        Dim aVisit As New Visit With {.Name = sName, .FieldSeason = CInt(sName.Substring(0, 4))}
+        With aVisit.TopoData
+            .DEM = New Raster(TestHost.WriteGrid(Path.Combine(sFolder, sName & ".asc"), fLeft, 0, 1, rows))
+            .TopoPoints = New TopoPoints(TestHost.DataFile("topo.shp"), "Code", "BF", "TB", 3, 1, 20)
+            .ChannelUnitsClipped = New PolygonDataSource(TestHost.DataFile("units.shp"))
+            .WettedExtent = New PolygonDataSource(TestHost.DataFile("units.shp"))
+            .SurveyExtent = New PolygonDataSource(TestHost.DataFile("survey.shp"))
+            .ChannelUnitList(1) = New ChannelUnit With {.Tier1 = "Pool", .Tier2 = "Slow"}
+            .ChannelUnitList(2) = New ChannelUnit With {.Tier1 = "Riffle", .Tier2 = "Fast"}
+        End With
+        Return aVisit
+    End Function
+
+    <Test>
+    Public Sub J15_ChangeDetectionOfTwoVisitsOnDifferentGrids()
+        Dim sFolder As String = TestHost.NewFolder()
+        ' 2 m of erosion on four cells of the pool (x 3-5, y 1-3) and 2 m of deposition on four of the riffle (y 6-8).
+        Dim newVisit = CreateVisit(sFolder, "2012_New", 0, Function(r, c) If(c >= 3 AndAlso c < 5, If(r >= 7 AndAlso r < 9, -2, If(r >= 2 AndAlso r < 4, 2, 0)), 0))
+        Dim oldVisit = CreateVisit(sFolder, "2011_Old", 0.5, Function(r, c) 0)
+        RBTEngine.Config.ErrorRasterPointDensityKernel = 2
+        Dim cd = Parse("<change_detection calculate='true'><error fis='FIS'><input type='slope'/><input type='pointdensity'/></error>" &
+                       "<dod type='probabilistic' threshold='0.95' spatialcoherence='0'/><budget_segregations><s mask='channel'/><s mask='tier1channelunits'/></budget_segregations></change_detection>")
+        Dim sResults As String = Path.Combine(sFolder, "results.xml")
+        Using xml As New XmlTextWriter(sResults, Text.Encoding.UTF8)
+            cd.ChangeDetection("Creek", newVisit, oldVisit, SelmeLioChangeDetectionType.TZero, New DirectoryInfo(sFolder), New DoDHistogramViewerClass, xml)
+        End Using
+
+        Dim results As New XmlDocument
+        results.Load(sResults)
+        Dim site As XmlNode = results.SelectSingleNode("dod/site")
+        Assert.AreEqual({"4", "4", "8", "4", "8"}, {"area_erosion_raw", "area_erosion_thresholded", "volume_erosion_thresholded", "area_deposition_thresholded", "volume_deposition_thresholded"}.Select(Function(s) site.SelectSingleNode(s).InnerText))
+        Assert.AreEqual("8", results.SelectSingleNode("dod/channel_nonchannel/class[@name='Channel']/volume_deposition").InnerText)
+        Assert.AreEqual({"4", "0"}, {"area_erosion", "area_deposition"}.Select(Function(s) results.SelectSingleNode("dod/tier1_channel_units/class[@name='Pool']/" & s).InnerText))
+        Assert.IsTrue(File.Exists(Path.Combine(sFolder, "GCD", "gcd_project.gcd")))
     End Sub
 
     <Test>

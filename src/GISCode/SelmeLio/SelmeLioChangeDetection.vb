@@ -358,12 +358,12 @@ Public Class SelmeLioChangeDetection
                     End If
 
                     Unit.Store()
-                    Marshal.ReleaseComObject(Unit)
+                    If Marshal.IsComObject(Unit) Then Marshal.ReleaseComObject(Unit)
                     Unit = fCursor.NextFeature
                 Loop
                 ' Releasing the cursor here means it no longer holds the feature class while the
                 ' geoprocessing tools below work on it.
-                Marshal.ReleaseComObject(fCursor)
+                If Marshal.IsComObject(fCursor) Then Marshal.ReleaseComObject(fCursor)
                 fCursor = Nothing
 
                 ' A random eight-character layer name keeps repeated calls from colliding with a
