@@ -26,13 +26,12 @@ Public Class CreateNewProjectForm
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        ' btnOK has DialogResult OK. Resetting it to None keeps the dialog open.
-        Me.DialogResult = Windows.Forms.DialogResult.None
-
         If String.IsNullOrEmpty(txtName.Text) Then
             MsgBox("Please provide a name for the project.", MsgBoxStyle.Information, My.Resources.ApplicationNameLong)
         ElseIf String.IsNullOrEmpty(txtDirectory.Text) OrElse Not IO.Directory.Exists(txtDirectory.Text) Then
             MsgBox("Please choose an existing folder for the project.", MsgBoxStyle.Information, My.Resources.ApplicationNameLong)
+        ElseIf IO.File.Exists(IO.Path.Combine(txtDirectory.Text, txtName.Text & ".gcd")) Then
+            MsgBox("A project with this name already exists in this folder. Please choose another name.", MsgBoxStyle.Information, My.Resources.ApplicationNameLong)
         Else
             Try
                 My.Settings.LastUsedProjectFolder = txtDirectory.Text

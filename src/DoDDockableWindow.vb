@@ -142,7 +142,7 @@ Public Class DoDDockableWindow
             ProjectManager.ds.UncertaintyProperties.AddUncertaintyPropertiesRow(txtName.Text, "", dodRow, If(newError Is Nothing, "", newError.Name), If(oldError Is Nothing, "", oldError.Name), _
                 If(eType = DoDTypes.MinimumLevelofDetection, numThreshold.Value, 0), 0, If(eType = DoDTypes.Probablistic, numThreshold.Value, 0), dod.m_bBaysian, dod.filterSize, 0, 0, _
                 dod.m_sDoDRasterThresholded, dod.ProbabilityHist, "", False, eType = DoDTypes.MinimumLevelofDetection, eType = DoDTypes.PropagatedError, eType = DoDTypes.Probablistic, _
-                newRow.Name, oldRow.Name, sRaw, dod.RawHist, eType.ToString, numThreshold.Value.ToString, stats.TotalThresholdedVolumeOfDifference.ToString, stats.TotalThresholdedNetVolumeDifference.ToString)
+                newRow.Name, oldRow.Name, sRaw, dod.RawHist, eType.ToString, If(eType = DoDTypes.PropagatedError, "", numThreshold.Value.ToString), stats.TotalThresholdedVolumeOfDifference.ToString, stats.TotalThresholdedNetVolumeDifference.ToString)
             ProjectManager.save()
             If My.Settings.AddOutputLayersToMap Then ProjectManager.ArcMapManager.AddDoD(dod.m_sDoDRasterThresholded, txtName.Text)
 

@@ -215,8 +215,7 @@ Public Class ErrorCalculationForm
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
         If Not ValidateForm() Then
-            ' btnOK has DialogResult OK. Resetting it to None keeps the dialog open so the user
-            ' can correct the form.
+            ' The dialog stays open so the user can correct the form.
             Me.DialogResult = Windows.Forms.DialogResult.None
             Return
         End If
@@ -258,6 +257,7 @@ Public Class ErrorCalculationForm
             GISCode.ArcMap.ArcMap.SetStatus(m_pArcMap, "")
 
         End Try
+        Me.DialogResult = Windows.Forms.DialogResult.OK
 
     End Sub
 

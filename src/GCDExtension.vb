@@ -6,7 +6,8 @@ Imports GCDPluggin.GISCode.GCD.GCDProject
 
 ''' <summary>
 ''' The GCD extension of ArcMap. It holds the state that the GCD commands share: whether a project
-''' is open. At start it opens the project that was current when ArcMap last closed.
+''' is open. At start it empties the temporary workspace (when ClearWorkspaceOnStartup is on) and
+''' opens the project that was current when ArcMap last closed.
 ''' </summary>
 <ComClass(GCDExtension.ClassId, GCDExtension.InterfaceId, GCDExtension.EventsId), _
 ProgId("GCD.GCDExtension")> _
@@ -48,8 +49,18 @@ Public Class GCDExtension
 
     Public Sub Startup(ByRef initializationData As Object) Implements IExtension.Startup
         ProjectManager.ArcMapManager = New ArcMapManager(initializationData)
+        If My.Settings.ClearWorkspaceOnStartup Then
+            For Each sEntry As String In IO.Directory.GetFileSystemEntries(GISCode.GP.WorkspaceManager.WorkspacePath)
+                If IO.Directory.Exists(sEntry) Then IO.Directory.Delete(sEntry, True) Else IO.File.Delete(sEntry)
+            Next
+        End If
         If Not String.IsNullOrEmpty(My.Settings.CurrentProjectName) AndAlso IO.File.Exists(My.Settings.CurrentProjectName) Then
-            ProjectManager.Load(My.Settings.CurrentProjectName)
+            Try
+                ProjectManager.Load(My.Settings.CurrentProjectName)
+            Catch ex As Exception
+                ProjectManager.Close()
+                GISCode.ErrorHandling.Exceptions.HandleExceptionUI(ex, "The last GCD project could not be opened.")
+            End Try
         End If
     End Sub
 

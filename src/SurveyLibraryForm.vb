@@ -85,10 +85,11 @@ Public Class SurveyLibraryForm
         Else
             Try
                 Dim gDEM As New RasterGDAL(txtRaster.Text, -1, "")
-                ProjectManager.ds.DEMSurvey.AddDEMSurveyRow(sName, gDEM.FullPath, If(rdoSingle.Checked, cboMethod.Text, ""), If(rdoMulti.Checked, txtMask.Text, ""), "", ProjectManager.ds.Project(0), _
+                Dim demRow As ProjectDS.DEMSurveyRow = ProjectManager.ds.DEMSurvey.AddDEMSurveyRow(sName, gDEM.FullPath, If(rdoSingle.Checked, cboMethod.Text, ""), If(rdoMulti.Checked, txtMask.Text, ""), "", ProjectManager.ds.Project(0), _
                     rdoSingle.Checked, rdoMulti.Checked, If(rdoMulti.Checked, txtMaskField.Text, ""), gDEM.CellSize, gDEM.Left, gDEM.Bottom, gDEM.Right, gDEM.Top, _
                     gDEM.Left, gDEM.Bottom, gDEM.Right, gDEM.Top, gDEM.FullPath, Environment.MachineName, gDEM.CellSize)
                 ProjectManager.save()
+                If My.Settings.AddInputLayersToMap Then ProjectManager.ArcMapManager.AddDEMSurvey(demRow)
                 txtName.Text = ""
                 txtRaster.Text = ""
                 LoadSurveys()

@@ -140,10 +140,24 @@ Public Class MxApplication
         Implements ESRI.ArcGIS.Carto.IMap
 
         Public ReadOnly LayerNames As New ComponentModel.BindingList(Of String)
+        Private ReadOnly m_layers As New List(Of ESRI.ArcGIS.Carto.ILayer)
 
         Public Sub AddLayer(ByVal pLayer As ESRI.ArcGIS.Carto.ILayer) Implements ESRI.ArcGIS.Carto.IMap.AddLayer
+            m_layers.Insert(0, pLayer)
             LayerNames.Insert(0, pLayer.Name)
         End Sub
+
+        Public ReadOnly Property LayerCount() As Integer Implements ESRI.ArcGIS.Carto.IMap.LayerCount
+            Get
+                Return m_layers.Count
+            End Get
+        End Property
+
+        Public ReadOnly Property Layer(ByVal index As Integer) As ESRI.ArcGIS.Carto.ILayer Implements ESRI.ArcGIS.Carto.IMap.Layer
+            Get
+                Return m_layers(index)
+            End Get
+        End Property
 
         Public ReadOnly Property MapUnits() As esriUnits Implements ESRI.ArcGIS.Carto.IMap.MapUnits
             Get

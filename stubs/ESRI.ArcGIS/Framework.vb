@@ -183,6 +183,9 @@ Namespace Carto
     ''' <summary>A map: its layers and its units.</summary>
     Public Interface IMap
         Sub AddLayer(ByVal pLayer As ILayer)
+        ReadOnly Property LayerCount() As Integer
+        ''' <summary>The layer at this index, the top one first.</summary>
+        ReadOnly Property Layer(ByVal index As Integer) As ILayer
         ReadOnly Property MapUnits() As esriSystem.esriUnits
     End Interface
 

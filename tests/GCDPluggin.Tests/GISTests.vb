@@ -52,6 +52,11 @@ Public Class GISTests
         Assert.IsEmpty(Validate("IN", "OUT"))
         Dim points As New TopoPointsWithFlowPoints(TestHost.DataFile("topo.shp"), "Code", "BF", "TB", "IN", "OUT", 3, 1, 4)
         Assert.AreEqual({1.5, 5.5, 98.5}, {points.InPoint.X, points.InPoint.Y, points.InPoint.Z})
+
+        Dim lErrors As New List(Of ErrorHandling.GISException)
+        Assert.IsFalse(New TopoPointsWithFlowPoints(TestHost.DataFile("topo.shp"), "Nope", "BF", "TB", "IN", "OUT", 3, 1, 4).Validate(lErrors, DEM()))
+        StringAssert.Contains("no Nope field", lErrors.Last().Message)
+        Assert.AreEqual(TestHost.DataFile("topo.shp"), lErrors.Last().Data("Feature Class"))
     End Sub
 
     <Test>

@@ -33,7 +33,17 @@ Public Class InstallTests
     <Test>
     Public Sub J2_HostCreatesTheRegisteredCommandsAndMenuEnabledInArcMap()
         TestHost.Install()
-        Dim app As New MxApplication()
+        ' The extension empties the temporary workspace, and starts with no project when the last one is damaged.
+        Dim sLeft As String = Path.Combine(GCDPluggin.GISCode.GP.WorkspaceManager.WorkspacePath, "left.txt")
+        File.WriteAllText(sLeft, "")
+        Dim sDamaged As String = Path.Combine(TestHost.NewFolder(), "damaged.gcd")
+        File.WriteAllText(sDamaged, "<ProjectDS><Project><Name>p</Na")
+        GCDPluggin.My.MySettings.Default.CurrentProjectName = sDamaged
+        Dim app As MxApplication = Nothing
+        Assert.That(TestHost.CloseMessages(Sub() app = New MxApplication()), Has.Some.Contains("could not be opened"))
+        Assert.IsFalse(File.Exists(sLeft))
+        Assert.IsFalse(GCDExtension.GetGCDExtension(app).IsCurrentProject)
+        Assert.That(GCDPluggin.My.MySettings.Default.CurrentProjectName, [Is].Null.Or.Empty)
         For Each sClsid As String In Clsids(Commands)
             Dim cmd As BaseCommand = ArcMapHost.Create(sClsid)
             cmd.OnCreate(app)

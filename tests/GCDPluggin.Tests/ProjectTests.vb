@@ -74,7 +74,7 @@ Public Class ProjectTests
     End Sub
 
     <Test>
-    Public Sub J4_NewProjectFormRefusesAnEmptyNameOrAMissingFolder()
+    Public Sub J4_NewProjectFormRefusesAnEmptyNameAMissingFolderOrAnExistingProject()
         Using frm As New CreateNewProjectForm(m_app)
             frm.Show()
             frm.txtDirectory.Text = TestHost.NewFolder()
@@ -84,6 +84,11 @@ Public Class ProjectTests
             frm.txtDirectory.Text = Path.Combine(frm.txtDirectory.Text, "missing")
             lMessages = TestHost.CloseMessages(Sub() frm.btnOK.PerformClick())
             Assert.That(lMessages, Has.Exactly(1).Contains("folder"))
+            frm.txtDirectory.Text = TestHost.NewFolder()
+            File.WriteAllText(Path.Combine(frm.txtDirectory.Text, "River.gcd"), "kept")
+            lMessages = TestHost.CloseMessages(Sub() frm.btnOK.PerformClick())
+            Assert.That(lMessages, Has.Exactly(1).Contains("already exists"))
+            Assert.AreEqual("kept", File.ReadAllText(Path.Combine(frm.txtDirectory.Text, "River.gcd")))
             Assert.AreEqual(DialogResult.None, frm.DialogResult)
         End Using
         Assert.IsFalse(GCDExtension.GetGCDExtension(m_app).IsCurrentProject)

@@ -66,6 +66,7 @@ Public Class SurveyTests
         Dim demRow As ProjectDS.DEMSurveyRow = AddSurvey("Survey2012", {New Double() {1, 2, 3}, New Double() {4, 5, 6}})
         Assert.AreEqual({1.0, 0.0, 0.0, 3.0, 2.0}, {demRow.CellResolution, demRow.ExtentLeft, demRow.ExtentBottom, demRow.ExtentRight, demRow.ExtentTop})
         Assert.AreEqual("Total Station", demRow.SingleMethodType)
+        Assert.Contains("Survey2012", m_app.Layers)
 
         ProjectManager.Load(ProjectManager.FilePath)
         Assert.AreEqual(3.0, ProjectManager.ds.DEMSurvey.Single().OriginalExtentRight)
@@ -85,6 +86,8 @@ Public Class SurveyTests
         Dim values = CalculateError(demRow, Sub(frm) frm.grdErrorProperties.Rows(0).Cells("ErrorValue").Value = "0.1")
         Assert.AreEqual({0.1, Double.NaN, 0.1}, values)
         Assert.Contains("dem - Uniform", m_app.Layers)
+        ProjectManager.ArcMapManager.AddErrSurface(demRow.GetErrorSurfaceRows().Single())
+        Assert.AreEqual(1, m_app.Layers.Where(Function(s) s = "dem - Uniform").Count(), "a raster already in the map is not added again")
     End Sub
 
     <Test>
@@ -121,11 +124,16 @@ Public Class SurveyTests
     End Sub
 
     <Test>
-    Public Sub J7_MalformedFISFileIsRefused()
+    Public Sub J7_MalformedFISFileIsRefusedAndAMissingLibraryIsEmpty()
         Dim sFIS As String = Path.Combine(TestHost.NewFolder(), "bad.fis")
         File.WriteAllText(sFIS, File.ReadAllText(TestHost.DataFile("slope.fis")).Replace("'trapmf',[0 0 10 20]", "'bellmf',[0 0 10 20]"))
         Dim ex As Exception = Assert.Catch(Sub() Call New GCDPluggin.GISCode.GCD.ESSAFISClass().parseFile(sFIS))
         Assert.AreEqual(sFIS, ex.Data("FIS File"))
+
+        Dim sLibrary As String = GCDPluggin.My.MySettings.Default.FISLibraryXML
+        GCDPluggin.My.MySettings.Default.FISLibraryXML = sFIS & ".xml"
+        Assert.AreEqual(0, ProjectManager.fisds.FISTable.Count, "a library file that does not exist is empty")
+        GCDPluggin.My.MySettings.Default.FISLibraryXML = sLibrary
     End Sub
 
 End Class

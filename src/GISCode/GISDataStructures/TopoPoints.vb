@@ -45,7 +45,6 @@ Public Class TopoPoints
         Dim nField As Integer = FindField(sFieldName)
         If nField < 0 Then
             Dim ex As New ErrorHandling.GISException(ErrorHandling.GISException.ErrorTypes.CriticalError, "The topo points have no " & sFieldName & " field", "Add the field that holds the point codes to the topo points feature class")
-            ex.Data.Add("Feature Class", FullPath)
             Throw ex
         End If
         Dim nCount As Integer = 0

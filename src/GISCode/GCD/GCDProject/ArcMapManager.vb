@@ -12,6 +12,11 @@ Public Class ArcMapManager
         m_pArcMap = pArcMap
     End Sub
 
+    ''' <summary>Adds a DEM survey's raster to the map, named after the survey.</summary>
+    Public Sub AddDEMSurvey(ByVal demRow As ProjectDS.DEMSurveyRow)
+        AddRaster(demRow.Source, demRow.Name)
+    End Sub
+
     ''' <summary>Adds an error surface's raster to the map, named after the error surface.</summary>
     Public Sub AddErrSurface(ByVal errRow As ProjectDS.ErrorSurfaceRow)
         AddRaster(errRow.Source, errRow.DEMSurveyRow.Name & " - " & errRow.Name)
@@ -22,12 +27,19 @@ Public Class ArcMapManager
         AddRaster(sPath, sName)
     End Sub
 
+    ''' <summary>A raster already in the map is added again only when AddMapLayersIfAlreadyPresent is on.</summary>
     Private Sub AddRaster(ByVal sPath As String, ByVal sName As String)
+        Dim pMxDoc As ESRI.ArcGIS.ArcMapUI.IMxDocument = m_pArcMap.Document
+        Dim pMap As IMap = pMxDoc.FocusMap
+        If Not My.Settings.AddMapLayersIfAlreadyPresent Then
+            For i As Integer = 0 To pMap.LayerCount - 1
+                If TypeOf pMap.Layer(i) Is IRasterLayer AndAlso String.Equals(CType(pMap.Layer(i), IRasterLayer).FilePath, sPath, StringComparison.OrdinalIgnoreCase) Then Return
+            Next
+        End If
         Dim pLayer As IRasterLayer = New RasterLayer
         pLayer.CreateFromFilePath(sPath)
         pLayer.Name = sName
-        Dim pMxDoc As ESRI.ArcGIS.ArcMapUI.IMxDocument = m_pArcMap.Document
-        pMxDoc.FocusMap.AddLayer(pLayer)
+        pMap.AddLayer(pLayer)
     End Sub
 
 End Class

@@ -23,14 +23,14 @@ Public Class ProjectManager
 
     ''' <summary>
     ''' The FIS library, read from the file that My.Settings.FISLibraryXML names (again when the
-    ''' setting changes); empty when it names none.
+    ''' setting changes); empty when that file does not exist.
     ''' </summary>
     Public Shared ReadOnly Property fisds() As FISLibrary
         Get
             If m_fisds Is Nothing OrElse m_sFISLibraryXML <> My.Settings.FISLibraryXML Then
                 m_fisds = New FISLibrary
                 m_sFISLibraryXML = My.Settings.FISLibraryXML
-                If Not String.IsNullOrEmpty(m_sFISLibraryXML) Then m_fisds.ReadXml(m_sFISLibraryXML)
+                If IO.File.Exists(m_sFISLibraryXML) Then m_fisds.ReadXml(m_sFISLibraryXML)
             End If
             Return m_fisds
         End Get
