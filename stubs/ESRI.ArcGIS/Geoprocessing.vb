@@ -322,7 +322,7 @@ Namespace Geoprocessor
             Dim nRows As Integer = CInt(Math.Round((extent(3) - extent(1)) / cellSize))
             Dim src As IntPtr = Open(points, Ogr.GDAL_OF_VECTOR)
             Try
-                Dim options As IntPtr = GDALGridOptionsNew(Args("-a", "count:radius1=" & radius.ToString("R", Globalization.CultureInfo.InvariantCulture) & ":radius2=" & radius.ToString("R", Globalization.CultureInfo.InvariantCulture),
+                Dim options As IntPtr = GDALGridOptionsNew(Args("-a", String.Format(Globalization.CultureInfo.InvariantCulture, "count:radius1={0}:radius2={0}", radius),
                     "-txe", extent(0), extent(0) + nCols * cellSize, "-tye", extent(1), extent(1) + nRows * cellSize, "-outsize", nCols, nRows, "-ot", "Float32"), IntPtr.Zero)
                 Dim usageError As Integer
                 Finish(GDALGrid(Ogr.ToUtf8(dest), src, options, usageError), "Counting the points of " & points)
@@ -438,18 +438,11 @@ Namespace Geoprocessor
             End Try
         End Sub
 
-        ''' <summary>A field of this type: "TEXT", "SHORT", "LONG", "FLOAT", "DOUBLE" or "DATE".</summary>
+        ''' <summary>A field of type "TEXT" (a string field), the type the code adds.</summary>
         Sub AddField(ByVal path As String, ByVal name As String, ByVal type As String)
-            Dim ogrType As Integer
-            Select Case type.ToUpperInvariant()
-                Case "TEXT" : ogrType = Ogr.OFTString
-                Case "SHORT", "LONG" : ogrType = Ogr.OFTInteger
-                Case "FLOAT", "DOUBLE" : ogrType = Ogr.OFTReal
-                Case "DATE" : ogrType = Ogr.OFTDate
-                Case Else : Throw New ArgumentException("The field type " & type & " is not supported.")
-            End Select
+            If Not String.Equals(type, "TEXT", StringComparison.OrdinalIgnoreCase) Then Throw New ArgumentException("The field type " & type & " is not supported here.")
             Dim dataset As IntPtr = Open(path, Ogr.GDAL_OF_VECTOR Or Ogr.GDAL_OF_UPDATE)
-            Dim fieldDefn As IntPtr = Ogr.OGR_Fld_Create(Ogr.ToUtf8(name), ogrType)
+            Dim fieldDefn As IntPtr = Ogr.OGR_Fld_Create(Ogr.ToUtf8(name), Ogr.OFTString)
             Try
                 Ogr.Check(Ogr.OGR_L_CreateField(Ogr.GDALDatasetGetLayer(dataset, 0), fieldDefn, 1), "Adding the field " & name & " to " & path)
             Finally
