@@ -11,6 +11,11 @@ Public Class GISTests
         Dim fCell As Double = 2.0004, fLeft As Double = 103.7, fBottom As Double = 50.3, fRight As Double = 250.3, fTop As Double = 99.1
         ConcurrencyManager.CreateOrthogonalityCellResolutionAndExtent(fCell, fLeft, fBottom, fRight, fTop)
         Assert.AreEqual({2.0, 102.0, 50.0, 252.0, 100.0}, {fCell, fLeft, fBottom, fRight, fTop})
+
+        ' A size with more than three decimals: the counts divide by the rounded 0.333.
+        fCell = 1 / 3 : fLeft = 500000.1 : fBottom = 5000000.2 : fRight = 500010 : fTop = 5000010
+        ConcurrencyManager.CreateOrthogonalityCellResolutionAndExtent(fCell, fLeft, fBottom, fRight, fTop)
+        Assert.That({fCell, fLeft, fBottom, fRight, fTop}, [Is].EqualTo({0.333, 1501501 * 0.333, 15015015 * 0.333, 1501532 * 0.333, 15015046 * 0.333}).Within(0.000001))
     End Sub
 
     <Test>
@@ -79,20 +84,30 @@ Public Class GISTests
         Assert.AreEqual({ErrorHandling.GISException.ErrorTypes.CriticalError, ErrorHandling.GISException.ErrorTypes.CriticalError, ErrorHandling.GISException.ErrorTypes.Warning}, lErrors.Select(Function(e) e.ErrorType))
     End Sub
 
+    Private Shared Function Features(ByVal sPath As String) As List(Of ESRI.ArcGIS.Geodatabase.IFeature)
+        Dim lFeatures As New List(Of ESRI.ArcGIS.Geodatabase.IFeature)
+        Dim cursor = New VectorDataSource(sPath).FeatureClass.Search(Nothing, False)
+        Dim feature = cursor.NextFeature()
+        Do Until feature Is Nothing
+            lFeatures.Add(feature)
+            feature = cursor.NextFeature()
+        Loop
+        Return lFeatures
+    End Function
+
     <Test>
     Public Sub J14_WrapperRunsItsToolAndReportsEmptyArgumentsAndToolErrors()
         Dim sIn As String = TestHost.DataFile("topo.shp")
         Dim sOut As String = Path.Combine(TestHost.NewFolder(), "clip.shp")
         GP.Analysis.Analysis.Clip_analysis(sIn, TestHost.DataFile("masks.shp"), sOut)
         Dim gClip As New VectorDataSource(sOut)
-        Dim cursor = gClip.FeatureClass.Search(Nothing, False)
-        Dim lPoints As New List(Of String)
-        Dim feature = cursor.NextFeature()
-        Do Until feature Is Nothing
-            lPoints.Add(feature.Value(gClip.FeatureClass.FindField("Code")) & " " & CType(feature.Shape, ESRI.ArcGIS.Geometry.IPoint).X)
-            feature = cursor.NextFeature()
-        Loop
+        Dim lPoints = Features(sOut).Select(Function(f) f.Value(gClip.FeatureClass.FindField("Code")) & " " & CType(f.Shape, ESRI.ArcGIS.Geometry.IPoint).X)
         Assert.AreEqual({"BF 2.5", "BF 4.5"}, lPoints)
+
+        ' The short Buffer wrapper passes its options: "NONE" keeps one polygon per point.
+        Dim sBuffer As String = Path.Combine(TestHost.NewFolder(), "buffer.shp")
+        GP.Analysis.Analysis.Buffer(sIn, sBuffer, 0.5, "FULL", "ROUND", "NONE")
+        Assert.AreEqual(Features(sIn).Count, Features(sBuffer).Count)
 
         Dim nRuns As Integer = Geoprocessor.Runs.Count
         Assert.Throws(Of Exception)(Sub() GP.Analysis.Analysis.Clip_analysis("", sIn, sOut))

@@ -9,9 +9,8 @@ Public Class ConcurrencyManager
         'completly encloses the input extent and
         'has edges on the new grid
         Dim ResolutionNoFloatingError As Double
-        ' The size is rounded to three decimals, but the counts below still divide by the
-        ' unrounded size, so edges are the rounded size times a whole count. A zero size gives
-        ' non-finite edges.
+        ' The size is rounded to three decimals and the counts below divide by that rounded size,
+        ' so edges are the rounded size times a whole count. A zero size gives non-finite edges.
         ResolutionNoFloatingError = Math.Round(CellResolution, 3)
 
         'now make the extent orthogonal to the new resolution
@@ -24,7 +23,7 @@ Public Class ConcurrencyManager
 
         'the left and lower line should be snap to the grid line
         'at a gridline that denotes a cells edges, not its center
-        count = ExtentLeft / CellResolution
+        count = ExtentLeft / ResolutionNoFloatingError
         ' Left and bottom round down and right and top round up, so the snapped extent never
         ' shrinks the input. Worked example with cell size 2: left 103.7 gives count 51.85,
         ' floored to 51, so the edge is 102. Right 250.3 gives 125.15, ceiled to 126, so the edge
@@ -34,18 +33,18 @@ Public Class ConcurrencyManager
         ' the same size share gridlines.
         leftGridLine = roundedLeftCount * ResolutionNoFloatingError
 
-        count = ExtentRight / CellResolution
+        count = ExtentRight / ResolutionNoFloatingError
         Dim roundedRightCount As Double = Math.Ceiling(count)
         lowerRightGridLine = roundedRightCount * ResolutionNoFloatingError
 
         'for the top and Right line
         'then the extent should enclose the lines
         'without actually falling on it
-        count = ExtentTop / CellResolution
+        count = ExtentTop / ResolutionNoFloatingError
         Dim roundedTopCount As Double = Math.Ceiling(count)
         UpperGridLine = roundedTopCount * ResolutionNoFloatingError
 
-        count = ExtentBottom / CellResolution
+        count = ExtentBottom / ResolutionNoFloatingError
         Dim roundedBottomCount As Double = Math.Floor(count)
         lowerGridLine = roundedBottomCount * ResolutionNoFloatingError
 

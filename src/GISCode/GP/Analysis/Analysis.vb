@@ -610,7 +610,9 @@ Public Module Analysis
         pBuff.in_features = inFeatures
         pBuff.out_feature_class = outFeatures
         pBuff.buffer_distance_or_field = distance
-        pBuff.dissolve_option = "ALL"
+        pBuff.line_side = lineSide
+        pBuff.line_end_type = lineEndType
+        pBuff.dissolve_option = dissolve
 
         pGP.SetEnvironmentValue("workspace", WorkspacePath)
         pGP.TemporaryMapLayers = False
