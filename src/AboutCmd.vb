@@ -86,6 +86,7 @@ Public NotInheritable Class AboutCmd
 
         Dim rAF As New AboutForm
         rAF.ShowDialog()
+        rAF.Dispose()
 
     End Sub
 

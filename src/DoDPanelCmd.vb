@@ -122,11 +122,12 @@ Public NotInheritable Class DoDPanelCmd
     End Property
 
     ''' <summary>
-    ''' Availability follows whether a project is open, re-read on each query.
+    ''' Availability follows whether a project is open, re-read on each query, once OnCreate found
+    ''' the dockable window.
     ''' </summary>
     Public Overrides ReadOnly Property Enabled() As Boolean
         Get
-            Return GCDExtension.GetGCDExtension(m_application).IsCurrentProject
+            Return m_enabled AndAlso GCDExtension.GetGCDExtension(m_application).IsCurrentProject
         End Get
     End Property
 

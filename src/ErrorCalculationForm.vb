@@ -98,6 +98,7 @@ Public Class ErrorCalculationForm
                         End If
                         pFeature = pFeatureCursor.NextFeature
                     Loop
+                    If Runtime.InteropServices.Marshal.IsComObject(pFeatureCursor) Then Runtime.InteropServices.Marshal.ReleaseComObject(pFeatureCursor)
                 Else
                     Dim e As New System.Exception("ErrorCalculationsForm.LoadSurveyMethods(): Survey method identifier field does not exist in shapefile.")
                     e.Data.Add("Mask Feature class", m_gMethodMask.FullPath)
@@ -232,6 +233,9 @@ Public Class ErrorCalculationForm
             ' SaveErrorCalculationToDataset returns Nothing on failure, and this check then skips
             ' raster creation.
             If TypeOf pErrorSurface Is ProjectDS.ErrorSurfaceRow Then
+                ' Only a saved surface closes the dialog; on a failed save it stays open with its input.
+                Me.DialogResult = Windows.Forms.DialogResult.OK
+                m_nErrorSurfaceID = pErrorSurface.ErrorSurfaceID
                 Dim errptr As New GISCode.GCD.ErrorSurfaceEngine(pErrorSurface)
                 Dim pErrSurface As GISCode.GISDataStructures.RasterGDAL = errptr.CreateErrorSurfaceRaster()
 
@@ -252,12 +256,13 @@ Public Class ErrorCalculationForm
 
         Finally
 
-            ' Runs on both success and failure so the cursor and status bar are always restored.
+            ' Runs on both success and failure so the cursor, status bar and buttons are always restored.
             System.Windows.Forms.Cursor.Current = Cursors.Default
             GISCode.ArcMap.ArcMap.SetStatus(m_pArcMap, "")
+            btnOK.Enabled = True
+            btnCancel.Enabled = True
 
         End Try
-        Me.DialogResult = Windows.Forms.DialogResult.OK
 
     End Sub
 
@@ -306,11 +311,13 @@ Public Class ErrorCalculationForm
             GCDProject.ProjectManager.save()
 
         Catch ex As Exception
-            ' Returning Nothing tells btnOK_Click to skip building the raster.
+            ' Returning Nothing tells btnOK_Click to skip building the raster. The rows added so far
+            ' go, with their property and FIS input rows (cascade), so a retry starts clean.
+            If pErrorSurface IsNot Nothing Then pErrorSurface.Delete()
             pErrorSurface = Nothing
-            ' Any exception whose message contains "Name" is reported as a duplicate name.
-            ' Everything else goes to the general handler.
-            If ex.Message.Contains("Name") Then
+            ' A constraint on the name is reported as a duplicate name. Everything else goes to the
+            ' general handler.
+            If TypeOf ex Is ConstraintException AndAlso ex.Message.Contains("Name") Then
                 MsgBox("An error surface with this name already exists. Please enter a new name.", MsgBoxStyle.Information, My.Resources.ApplicationNameLong)
             Else
                 GISCode.ErrorHandling.Exceptions.HandleExceptionUI(ex, "Error saving the error surface to the GCD project.")
@@ -377,7 +384,8 @@ Public Class ErrorCalculationForm
     End Function
 
     Private Sub MultiErrorPropertiesDataGridView_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdErrorProperties.CellValueChanged
-        LoadFISInputs()
+        ' Only a change of error type (column 0) changes the FIS inputs.
+        If e.ColumnIndex = 0 Then LoadFISInputs()
     End Sub
 
     Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grdErrorProperties.EditingControlShowing

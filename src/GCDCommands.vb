@@ -244,5 +244,6 @@ Public NotInheritable Class CreateNewProjectCmd
         Dim projectForm As New CreateNewProjectForm(m_application)
         ' Modal, so ArcMap waits here until the form closes; the dialog result is not used.
         projectForm.ShowDialog()
+        projectForm.Dispose()
     End Sub
 End Class

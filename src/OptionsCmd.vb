@@ -113,5 +113,6 @@ Public NotInheritable Class OptionsCmd
     Dim OptionsForm As New OptionsForm(m_pArcMap)
     ' The dialog is modal, so ArcMap waits here until it closes.
     OptionsForm.ShowDialog()
+    OptionsForm.Dispose()
     End Sub
 End Class

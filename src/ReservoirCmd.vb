@@ -100,6 +100,7 @@ Public NotInheritable Class ReservoirCmd
         Dim m_DifferencingForm As New ReservoirForm2(m_application)
         ' A new modal form is built on every click, and OnClick waits until it closes.
         m_DifferencingForm.ShowDialog()
+        m_DifferencingForm.Dispose()
     End Sub
 
     Public Overloads Overrides ReadOnly Property Enabled() As Boolean

@@ -135,6 +135,7 @@ Public NotInheritable Class SurveyLibraryCmd
         Dim SurveyLibraryFrm As New SurveyLibraryForm(m_application)
         ' Modal, so OnClick does not return until the dialog closes.
         SurveyLibraryFrm.ShowDialog()
+        SurveyLibraryFrm.Dispose()
     End Sub
 
     Public Overrides ReadOnly Property Enabled() As Boolean

@@ -521,6 +521,8 @@ Namespace AnalysisTools
         Public Property target_features() As Object
         Public Property join_features() As Object
         Public Property out_feature_class() As Object
+        Public Property join_operation() As Object
+        Public Property join_type() As Object
     End Class
 
     Public Class GenerateNearTable
@@ -529,6 +531,8 @@ Namespace AnalysisTools
         Public Property near_features() As Object
         Public Property out_table() As Object
         Public Property search_radius() As Object
+        Public Property location() As Object
+        Public Property angle() As Object
         Public Property closest() As Object
         Public Property closest_count() As Object
     End Class

@@ -109,6 +109,16 @@ Public Class GISTests
         GP.Analysis.Analysis.Buffer(sIn, sBuffer, 0.5, "FULL", "ROUND", "NONE")
         Assert.AreEqual(Features(sIn).Count, Features(sBuffer).Count)
 
+        ' The options reach the tools that are only recorded here.
+        GP.Analysis.Analysis.SpatialJoin_Analysis(New FileInfo(sIn), New FileInfo(sBuffer), New FileInfo(sOut), "JOIN_ONE_TO_MANY", False)
+        Dim join = DirectCast(Geoprocessor.Runs.Last().Tool, ESRI.ArcGIS.AnalysisTools.SpatialJoin)
+        Assert.AreEqual({"JOIN_ONE_TO_MANY", "False"}, {join.join_operation, join.join_type})
+        GP.Analysis.Analysis.NearTable(New FileInfo(sIn), New FileInfo(sBuffer), "near.dbf", location:=True, angle:=True)
+        Dim near = DirectCast(Geoprocessor.Runs.Last().Tool, ESRI.ArcGIS.AnalysisTools.GenerateNearTable)
+        Assert.AreEqual({"True", "True"}, {near.location, near.angle})
+        GP.Analysis.Analysis.SummaryStats(sIn, "stats.dbf", "Code COUNT", "Code")
+        Assert.AreEqual("Code", DirectCast(Geoprocessor.Runs.Last().Tool, ESRI.ArcGIS.AnalysisTools.Statistics).case_field)
+
         Dim nRuns As Integer = Geoprocessor.Runs.Count
         Assert.Throws(Of Exception)(Sub() GP.Analysis.Analysis.Clip_analysis("", sIn, sOut))
         Assert.AreEqual(nRuns, Geoprocessor.Runs.Count)

@@ -102,11 +102,31 @@ Public Class SurveyTests
         Dim values = CalculateError(demRow, Sub(frm)
                                                frm.grdErrorProperties.Rows(0).Cells(0).Value = "SlopeFIS"
                                                frm.grdFISInputs.Rows(0).Cells(1).Value = "slope"
+                                               ' Editing an error value keeps the surfaces chosen for the FIS inputs.
+                                               frm.grdErrorProperties.Rows(0).Cells("ErrorValue").Value = "0.2"
                                                frm.txtName.Text = "FIS"
                                            End Sub)
         ' Slope 5 is only Low (output Small, centroid 0.1), 50 only High (Large, 0.5); 15 is half of
         ' each: Small clipped at 0.5 has area 0.075, Large 0.15, so (0.075 * 0.1 + 0.15 * 0.5) / 0.225.
         Assert.That(values, [Is].EqualTo({0.1, 0.367, 0.5}).Within(0.002))
+    End Sub
+
+    <Test>
+    Public Sub J7_AFailedSaveLeavesNoRowsAndTheDialogOpenForARetry()
+        Dim demRow = AddSurvey("retry", {New Double() {1, 2}})
+        ' A folder in the project file's place makes the save fail.
+        File.Delete(ProjectManager.FilePath)
+        Directory.CreateDirectory(ProjectManager.FilePath)
+        Using frm As New ErrorCalculationForm(m_app, demRow)
+            frm.Show()
+            Assert.That(TestHost.CloseMessages(Sub() frm.btnOK.PerformClick()), Has.Some.Contains("Error saving"))
+            Assert.AreEqual(DialogResult.None, frm.DialogResult)
+            Assert.AreEqual(0, demRow.GetErrorSurfaceRows().Count)
+            Directory.Delete(ProjectManager.FilePath)
+            Assert.That(TestHost.CloseMessages(Sub() frm.btnOK.PerformClick()), Has.Some.Contains("completed successfully"))
+            Assert.AreEqual(DialogResult.OK, frm.DialogResult)
+        End Using
+        Assert.AreEqual("Uniform", demRow.GetErrorSurfaceRows().Single().Name)
     End Sub
 
     <Test>

@@ -48,6 +48,8 @@ Public Module Analysis
         pSpatialJoin.target_features = targetFeatures.FullName
         pSpatialJoin.join_features = joinFeatures.FullName
         pSpatialJoin.out_feature_class = outFeatures.FullName
+        pSpatialJoin.join_operation = joinOperation
+        pSpatialJoin.join_type = CStr(joinType)
 
 
         ' The workspace environment is where the tool resolves names that are not full paths.
@@ -197,8 +199,10 @@ Public Module Analysis
         pGenerateNearTable.out_table = outTable
         ' The search radius is handed over as text; "50" is used when the caller omits it.
         pGenerateNearTable.search_radius = searchRadius
-        ' CStr turns the Boolean into the text "True" or "False", and that text is what the tool
+        ' CStr turns each Boolean into the text "True" or "False", and that text is what the tool
         ' receives.
+        pGenerateNearTable.location = CStr(location)
+        pGenerateNearTable.angle = CStr(angle)
         pGenerateNearTable.closest = CStr(closest)
         ' CInt throws OverflowException when count lies outside the Int32 range, before any tool
         ' runs; when omitted, count is 3.
@@ -252,7 +256,7 @@ Public Module Analysis
         pStatistics.in_table = inTable
         pStatistics.out_table = outTable
         pStatistics.statistics_fields = fieldCalcs
-        pStatistics.case_field = ""
+        pStatistics.case_field = caseField
 
         pGP.SetEnvironmentValue("workspace", WorkspacePath)
         pGP.TemporaryMapLayers = False
@@ -576,7 +580,7 @@ Public Module Analysis
             ex.Data.Add("sOutFeatures", outFeatures)
             ex.Data.Add("fields_to_copy", fields_to_copy)
             AddGPMessagesToException(ex, pGP)
-            Throw ex
+            Throw
         Finally
             pGP.AddOutputsToMap = addToMap
         End Try
