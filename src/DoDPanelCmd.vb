@@ -65,7 +65,7 @@ Public NotInheritable Class DoDPanelCmd
 
         ' The window is looked up by this braced GUID, so it has to match the dockable window's
         ' own ClassId.
-        m_DockableWindowGUID = "{" & "63577f5f-2916-4acb-8375-11b52c5fcbd8".ToString() & "}"
+        m_DockableWindowGUID = "{63577f5f-2916-4acb-8375-11b52c5fcbd8}"
 
         Try
             ' The bitmap is an embedded resource named after the class, here "DoDPanelCmd.bmp". A
@@ -144,11 +144,11 @@ Public NotInheritable Class DoDPanelCmd
 
     Private Sub SetupDockableWindow()
         If m_dockableWindow Is Nothing Then
-            Dim dockabelWindowManager As IDockableWindowManager = m_application
-            If TypeOf dockabelWindowManager Is IDockableWindowManager Then
+            Dim dockableWindowManager As IDockableWindowManager = m_application
+            If TypeOf dockableWindowManager Is IDockableWindowManager Then
                 Dim uid As UID = New UID()
                 uid.Value = m_DockableWindowGUID
-                m_dockableWindow = dockabelWindowManager.GetDockableWindow(uid)
+                m_dockableWindow = dockableWindowManager.GetDockableWindow(uid)
                 If TypeOf m_dockableWindow Is IDockableWindow Then
                     ' OK, so now we now obtaining a handle to the "Window..." not the "Dockable Window..."
                     m_dockableWindow.Show(False) ' Starts off hidden.

@@ -8,7 +8,7 @@ Public Class ErrorCalculationForm
     'added for multiple survey methods
     Public demSource As String
     Public m_pDEM As ESRI.ArcGIS.Geodatabase.IRasterDataset
-    Public _IdentfierField As String
+    Public _IdentifierField As String
     Private m_gMethodMask As GISCode.GISDataStructures.PolygonDataSource
     Private m_DEMRow As ProjectDS.DEMSurveyRow
     Private ReadOnly Property IsNew() As Boolean
@@ -236,13 +236,11 @@ Public Class ErrorCalculationForm
                 ' Only a saved surface closes the dialog; on a failed save it stays open with its input.
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 m_nErrorSurfaceID = pErrorSurface.ErrorSurfaceID
-                Dim errptr As New GISCode.GCD.ErrorSurfaceEngine(pErrorSurface)
-                Dim pErrSurface As GISCode.GISDataStructures.RasterGDAL = errptr.CreateErrorSurfaceRaster()
+                Dim errorEngine As New GISCode.GCD.ErrorSurfaceEngine(pErrorSurface)
+                Dim pErrSurface As GISCode.GISDataStructures.RasterGDAL = errorEngine.CreateErrorSurfaceRaster()
 
                 If My.Settings.AddOutputLayersToMap AndAlso TypeOf pErrSurface Is GISCode.GISDataStructures.RasterGDAL Then
-                    If My.Settings.AddOutputLayersToMap Then
-                        GCDProject.ProjectManager.ArcMapManager.AddErrSurface(pErrorSurface)
-                    End If
+                    GCDProject.ProjectManager.ArcMapManager.AddErrSurface(pErrorSurface)
                 End If
 
                 System.Windows.Forms.Cursor.Current = Cursors.Default
@@ -329,7 +327,7 @@ Public Class ErrorCalculationForm
 
     Private Function ValidateForm() As Boolean
 
-        Dim UniformError As Boolean = False
+        Dim bUnmappedInput As Boolean = False
 
         If String.IsNullOrEmpty(txtName.Text) Then
             MsgBox("Please provide a name for this error calculation.", MsgBoxStyle.Information, My.Resources.ApplicationNameLong)
@@ -367,14 +365,14 @@ Public Class ErrorCalculationForm
             Next
 
             'Check all inputs mapped
-            UniformError = False
+            bUnmappedInput = False
             For Each dr As DataGridViewRow In grdFISInputs.Rows
                 ' Every listed FIS input must be mapped. An empty grid passes this check.
                 If String.IsNullOrEmpty(dr.Cells(1).Value) Then
-                    UniformError = True
+                    bUnmappedInput = True
                 End If
             Next
-            If UniformError Then
+            If bUnmappedInput Then
                 MsgBox("All FIS inputs must have an associated surface selected.", MsgBoxStyle.Information, My.Resources.ApplicationNameLong)
                 Return False
             End If
@@ -383,31 +381,29 @@ Public Class ErrorCalculationForm
         Return True
     End Function
 
-    Private Sub MultiErrorPropertiesDataGridView_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdErrorProperties.CellValueChanged
+    Private Sub grdErrorProperties_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdErrorProperties.CellValueChanged
         ' Only a change of error type (column 0) changes the FIS inputs.
         If e.ColumnIndex = 0 Then LoadFISInputs()
     End Sub
 
-    Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grdErrorProperties.EditingControlShowing
+    Private Sub grdErrorProperties_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grdErrorProperties.EditingControlShowing
         Dim cb As ComboBox = TryCast(e.Control, ComboBox)
         If cb Is Nothing Then
             Return
         End If
         ' First remove event handler to keep from attaching multiple:
 
-        RemoveHandler cb.SelectionChangeCommitted, AddressOf editingComboBox_SelectedIndexChanged
+        RemoveHandler cb.SelectionChangeCommitted, AddressOf editingComboBox_SelectionChangeCommitted
         ' Now attach the event handler
-        AddHandler cb.SelectionChangeCommitted, AddressOf editingComboBox_SelectedIndexChanged
+        AddHandler cb.SelectionChangeCommitted, AddressOf editingComboBox_SelectionChangeCommitted
     End Sub
 
-    Private Sub editingComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub editingComboBox_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs)
         'generate a list of FIS Inputs
         LoadFISInputs()
-        Dim comboBox As ComboBox = DirectCast(sender, ComboBox)
-        ' The sender is the grid's combo editing control, which is both a ComboBox and a
-        ' DataGridViewComboBoxEditingControl.
-        Dim editingComboBoxCell As DataGridViewComboBoxEditingControl = DirectCast(sender, DataGridViewComboBoxEditingControl)
-        grdErrorProperties.CurrentCell.Value = editingComboBoxCell.Items(editingComboBoxCell.SelectedIndex)
+        ' The sender is the grid's combo editing control.
+        Dim editingControl As DataGridViewComboBoxEditingControl = DirectCast(sender, DataGridViewComboBoxEditingControl)
+        grdErrorProperties.CurrentCell.Value = editingControl.Items(editingControl.SelectedIndex)
         grdErrorProperties.EndEdit()
 
         UpdateDefaultName()
@@ -436,26 +432,26 @@ Public Class ErrorCalculationForm
 
         'Set the default name
         Dim sSuggestedName As String = ""
-        Dim sSuggestedName0 As String = ""
+        Dim sBaseName As String = ""
         If nUniformCount > 0 Then
             'Uniform
             If nFISCount > 0 Then
                 'Mixed
-                sSuggestedName0 = "Mixed FIS and Uniform"
+                sBaseName = "Mixed FIS and Uniform"
             Else
                 If nUniformCount > 1 Then
-                    sSuggestedName0 = "Multi-Method"
+                    sBaseName = "Multi-Method"
                 Else
-                    sSuggestedName0 = "Uniform"
+                    sBaseName = "Uniform"
                 End If
             End If
         ElseIf nFISCount > 0 Then
             'FIS
-            sSuggestedName0 = "FIS"
+            sBaseName = "FIS"
         End If
 
         'Validate the name is unique for the survey
-        sSuggestedName = sSuggestedName0
+        sSuggestedName = sBaseName
         nDefaultNameNumber = 0
         ' Tries the bare name first, then appends 1, 2, ... For example, if "FIS" and "FIS1"
         ' exist, this yields "FIS2". The check runs against every error surface in the project,
@@ -463,7 +459,7 @@ Public Class ErrorCalculationForm
         ' ValidateForm still rejects a clash on OK.
         Do
             If nDefaultNameNumber > 0 Then
-                sSuggestedName = sSuggestedName0 & nDefaultNameNumber.ToString
+                sSuggestedName = sBaseName & nDefaultNameNumber.ToString
             End If
             nDefaultNameNumber += 1
         Loop While GCDProject.ProjectManager.ds.ErrorSurface.Select("Name Like '" & sSuggestedName & "'").Count > 0 AndAlso nDefaultNameNumber < 999

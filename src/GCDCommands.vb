@@ -61,7 +61,7 @@ Public NotInheritable Class CloseProjectCmd
     End Sub
 
     Private Shared Sub ArcGISCategoryRegistration(ByVal registerType As Type)
-        ' The tripled braces emit literal braces around the GUID, giving
+        ' The doubled braces emit literal braces around the GUID, giving
         ' "HKEY_CLASSES_ROOT\CLSID\{910d74a3-a244-49e5-a367-bfdbb6b600c5}" for this class.
         Dim regKey As String = String.Format("HKEY_CLASSES_ROOT\CLSID\{{{0}}}", registerType.GUID)
         MxCommands.Register(regKey)

@@ -52,10 +52,10 @@ Public NotInheritable Class HelpMenu
         ' Items appear in the order they are added. Each is looked up by its CLSID in braces, so
         ' these values must stay equal to the commands' ComClass GUIDs, and those commands must be
         ' registered too.
-        Me.AddItem("{" & GCDPluggin.OnlineHelpCmd.ClassId.ToString() & "}")
-        Me.AddItem("{" & GCDPluggin.GCDWebSiteCmd.ClassId.ToString() & "}")
-        Me.AddItem("{" & GCDPluggin.GCDForumCmd.ClassId.ToString() & "}")
-        Me.AddItem("{" & GCDPluggin.RequestDemoCmd.ClassId.ToString() & "}")
+        Me.AddItem("{" & GCDPluggin.OnlineHelpCmd.ClassId & "}")
+        Me.AddItem("{" & GCDPluggin.GCDWebSiteCmd.ClassId & "}")
+        Me.AddItem("{" & GCDPluggin.GCDForumCmd.ClassId & "}")
+        Me.AddItem("{" & GCDPluggin.RequestDemoCmd.ClassId & "}")
     End Sub
 
     Public Overrides ReadOnly Property Caption() As String

@@ -185,7 +185,7 @@ Imports System.IO
     ''' Returns the RealVersion registry value. It throws if the key or the value is missing.
     ''' </summary>
     Private Function GetArcGISVersion() As String
-        Dim sGcdVersion As String = String.Empty
+        Dim sArcGISVersion As String = String.Empty
 
         Dim oESRIKey As RegistryKey
         oESRIKey = Registry.LocalMachine.OpenSubKey(m_sArcGISRegistryKey, False)
@@ -194,7 +194,7 @@ Imports System.IO
 
             If oESRIKey.GetValueNames().Contains(m_sRealVersionKey) Then
 
-                sGcdVersion = oESRIKey.GetValue(m_sRealVersionKey, "")
+                sArcGISVersion = oESRIKey.GetValue(m_sRealVersionKey, "")
 
             Else
 
@@ -208,7 +208,7 @@ Imports System.IO
 
         End If
 
-        Return sGcdVersion
+        Return sArcGISVersion
 
     End Function
 

@@ -97,10 +97,10 @@ Public NotInheritable Class ReservoirCmd
 
     Public Overrides Sub OnClick()
         'create the form
-        Dim m_DifferencingForm As New ReservoirForm2(m_application)
+        Dim reservoirForm As New ReservoirForm2(m_application)
         ' A new modal form is built on every click, and OnClick waits until it closes.
-        m_DifferencingForm.ShowDialog()
-        m_DifferencingForm.Dispose()
+        reservoirForm.ShowDialog()
+        reservoirForm.Dispose()
     End Sub
 
     Public Overloads Overrides ReadOnly Property Enabled() As Boolean

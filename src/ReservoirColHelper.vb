@@ -26,7 +26,7 @@ Public Class ReservoirColHelper
             Else
                 ' Only spaces are trimmed from the units, so "Volume" and " (m3) " give "Volume
                 ' (m3)".
-                Return m_sMetricName & " " & m_sUnits.Trim(CType(" ", Char))
+                Return m_sMetricName & " " & m_sUnits.Trim(" "c)
             End If
         End Get
     End Property

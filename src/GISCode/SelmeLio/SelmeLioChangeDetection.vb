@@ -786,8 +786,8 @@ Public Class SelmeLioChangeDetection
         ' Generate Point Density raster. Add its path into Dictionary with FIS rule
         If cFISInputs.Contains(FISInputTypes.PointDensity) Then
             Dim sPtDensityFolder As String = "PointDensity"
-            Dim diAsscSurfSlope As DirectoryInfo = diAsscSurfFolder.CreateSubdirectory(sPtDensityFolder)
-            sResultRaster = Raster.GetNewSafeName(diAsscSurfSlope.FullName, sRasterType, "PD_" & gcdSurvey.Name)
+            Dim diAsscSurfPtDensity As DirectoryInfo = diAsscSurfFolder.CreateSubdirectory(sPtDensityFolder)
+            sResultRaster = Raster.GetNewSafeName(diAsscSurfPtDensity.FullName, sRasterType, "PD_" & gcdSurvey.Name)
 
             ' Circle kernel whose radius comes from configuration in map units, with density per
             ' square meter.
@@ -825,20 +825,20 @@ Public Class SelmeLioChangeDetection
         If Not File.Exists(sTemplatePath) Then
             Throw New Exception("Could not find required template '" & sTemplatePath & "'")
         End If
-        Dim srName As StreamReader
+        Dim srTemplate As StreamReader
         Try
             ' A locked template gets a UIMessage naming the file, trimmed to 80 characters, before
             ' the exception is passed on.
-            srName = New StreamReader(sTemplatePath)
+            srTemplate = New StreamReader(sTemplatePath)
         Catch ex As IO.IOException
             Dim Filename As String = FileSystem.FileSystem.TrimFilename(sTemplatePath, 80)
             ex.Data("UIMessage") = "Could not access the file '" & Filename & "' because it is being used by another program."
             Throw ex
         End Try
-        Dim sr As String = srName.ReadToEnd
-        srName.Close()
+        Dim sTemplate As String = srTemplate.ReadToEnd
+        srTemplate.Close()
 
-        Dim sbContent As New StringBuilder(sr)
+        Dim sbContent As New StringBuilder(sTemplate)
         ' Each placeholder is replaced everywhere it appears, and a placeholder absent from the
         ' template simply produces nothing. Numbers are converted to text with the current
         ' culture.

@@ -15,7 +15,7 @@ Public Class ConcurrencyManager
 
         'now make the extent orthogonal to the new resolution
         Dim leftGridLine As Double
-        Dim lowerRightGridLine As Double
+        Dim rightGridLine As Double
         Dim lowerGridLine As Double
         Dim UpperGridLine As Double
         Dim count As Double
@@ -35,7 +35,7 @@ Public Class ConcurrencyManager
 
         count = ExtentRight / ResolutionNoFloatingError
         Dim roundedRightCount As Double = Math.Ceiling(count)
-        lowerRightGridLine = roundedRightCount * ResolutionNoFloatingError
+        rightGridLine = roundedRightCount * ResolutionNoFloatingError
 
         'for the top and Right line
         'then the extent should enclose the lines
@@ -52,7 +52,7 @@ Public Class ConcurrencyManager
         CellResolution = ResolutionNoFloatingError
         ExtentLeft = leftGridLine
         ExtentBottom = lowerGridLine
-        ExtentRight = lowerRightGridLine
+        ExtentRight = rightGridLine
         ExtentTop = UpperGridLine
     End Sub
     Public Shared Sub CreateConcurrentAndOrthogonalRasters(ByVal gRaster1 As Raster, ByVal gRaster2 As Raster, ByVal outRaster1 As String, ByVal outRaster2 As String)
