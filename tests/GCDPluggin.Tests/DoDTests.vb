@@ -50,7 +50,7 @@ Public Class DoDTests
     End Function
 
     <Test>
-    Public Sub J8_PanelRunsAMinimumLevelOfDetectionAndRecordsIt()
+    Public Sub PanelRunsAMinimumLevelOfDetectionAndRecordsIt()
         AddSurveys()
         Using main As New MainForm(m_app)
             main.Show()
@@ -74,7 +74,7 @@ Public Class DoDTests
     End Sub
 
     <Test>
-    Public Sub J8_EachMethodKeepsTheChangeItShould()
+    Public Sub EachMethodKeepsTheChangeItShould()
         Dim dod As UncertaintyAnalysisClass = AddSurveys()
         dod.CalculateMinLoDDoD(0.25)
         Assert.AreEqual({1.25, 3.0, 1.0, 2.8, 1.0, 3.0}, Totals(dod))
@@ -91,7 +91,7 @@ Public Class DoDTests
     End Sub
 
     <Test>
-    Public Sub J8_ProbabilityOfChangeAndItsSpatialCoherence()
+    Public Sub ProbabilityOfChangeAndItsSpatialCoherence()
         Assert.AreEqual(0.95, UncertaintyAnalysisClass.ProbabilityOfChange(-1.96, 1), 0.0001)
         Assert.AreEqual(0.6827, UncertaintyAnalysisClass.ProbabilityOfChange(0.5, 0.5), 0.0001)
         Assert.IsNaN(UncertaintyAnalysisClass.ProbabilityOfChange(Double.NaN, 1))
@@ -105,7 +105,7 @@ Public Class DoDTests
     End Sub
 
     <Test>
-    Public Sub J8_StatsFromAHistogram()
+    Public Sub StatsFromAHistogram()
         Dim sRaw As String = Path.Combine(m_sFolder, "raw.csv")
         Dim sThr As String = Path.Combine(m_sFolder, "thr.csv")
         File.WriteAllText(sRaw, "Elevation Change,Area Erosion,Area Deposition,Volume Erosion,Volume Deposition" & vbLf & "-0.5,4,0,2,0" & vbLf & "0.5,0,2,0,1" & vbLf & "1.5,0,1,0,1.5" & vbLf)
@@ -119,7 +119,7 @@ Public Class DoDTests
     End Sub
 
     <Test>
-    Public Sub J8_PanelCommandRefusesWithoutSpatialAnalystAndShowsThePanelsState()
+    Public Sub PanelCommandRefusesWithoutSpatialAnalystAndShowsThePanelsState()
         Dim cmd As New DoDPanelCmd()
         cmd.OnCreate(m_app)
         Assert.IsTrue(cmd.Enabled)

@@ -2,7 +2,7 @@
 Public Class FormsTests
 
     <Test>
-    Public Sub J3_AboutShowsNameAndVersion()
+    Public Sub AboutShowsNameAndVersion()
         Using frm As New AboutForm()
             frm.Show()
             Assert.AreEqual("Geomorphic Change Detection", frm.lblName.Text)
@@ -11,7 +11,7 @@ Public Class FormsTests
     End Sub
 
     <Test>
-    Public Sub J10_OptionsSavesOnOKAndCancelKeepsTheSavedValue()
+    Public Sub OptionsSavesOnOKAndCancelKeepsTheSavedValue()
         Dim settings As GCDPluggin.My.MySettings = GCDPluggin.My.MySettings.Default
         Dim nOld As Integer = settings.ChartHeight
         Try
@@ -39,7 +39,7 @@ Public Class FormsTests
     End Sub
 
     <Test>
-    Public Sub J11_HelpMenuListsTheFourHelpCommandsInOrder()
+    Public Sub HelpMenuListsTheFourHelpCommandsInOrder()
         Dim ids As String() = {OnlineHelpCmd.ClassId, GCDWebSiteCmd.ClassId, GCDForumCmd.ClassId, RequestDemoCmd.ClassId}
         Assert.That(New HelpMenu().Items, [Is].EqualTo(ids.Select(Function(id) "{" & id & "}")))
     End Sub

@@ -7,7 +7,7 @@ Imports GCDPluggin.GISCode.GCD.Concurrency
 Public Class GISTests
 
     <Test>
-    Public Sub J12_OrthogonalExtentSnapsOutwardOnTheRoundedCellSize()
+    Public Sub OrthogonalExtentSnapsOutwardOnTheRoundedCellSize()
         Dim fCell As Double = 2.0004, fLeft As Double = 103.7, fBottom As Double = 50.3, fRight As Double = 250.3, fTop As Double = 99.1
         ConcurrencyManager.CreateOrthogonalityCellResolutionAndExtent(fCell, fLeft, fBottom, fRight, fTop)
         Assert.AreEqual({2.0, 102.0, 50.0, 252.0, 100.0}, {fCell, fLeft, fBottom, fRight, fTop})
@@ -19,7 +19,7 @@ Public Class GISTests
     End Sub
 
     <Test>
-    Public Sub J12_ConcurrentSurveysStayAndOthersAreResampledOntoTheSharedGrid()
+    Public Sub ConcurrentSurveysStayAndOthersAreResampledOntoTheSharedGrid()
         Dim sFolder As String = TestHost.NewFolder()
         Dim rows As Double()() = {New Double() {1, 2, 3}, New Double() {4, 5, 6}, New Double() {7, 8, 9}}
         Dim sNew As String = TestHost.WriteGrid(Path.Combine(sFolder, "new.asc"), 0, 0, 1, rows)
@@ -53,7 +53,7 @@ Public Class GISTests
     End Function
 
     <Test>
-    Public Sub J13_TopoPointsWithFlowPointsValidateAgainstTheDEM()
+    Public Sub TopoPointsWithFlowPointsValidateAgainstTheDEM()
         Assert.IsEmpty(Validate("IN", "OUT"))
         Dim points As New TopoPointsWithFlowPoints(TestHost.DataFile("topo.shp"), "Code", "BF", "TB", "IN", "OUT", 3, 1, 4)
         Assert.AreEqual({1.5, 5.5, 98.5}, {points.InPoint.X, points.InPoint.Y, points.InPoint.Z})
@@ -65,7 +65,7 @@ Public Class GISTests
     End Sub
 
     <Test>
-    Public Sub J13_InflowBelowOutflowOrAMissingFlowPointIsAnError()
+    Public Sub InflowBelowOutflowOrAMissingFlowPointIsAnError()
         Dim lErrors = Validate("OUT", "IN")
         Assert.AreEqual(1, lErrors.Count)
         Assert.AreEqual(ErrorHandling.GISException.ErrorTypes.Warning, lErrors(0).ErrorType)
@@ -78,7 +78,7 @@ Public Class GISTests
     End Sub
 
     <Test>
-    Public Sub J13_TooFewBankPointsAreCriticalAndFewerThanDesiredAWarning()
+    Public Sub TooFewBankPointsAreCriticalAndFewerThanDesiredAWarning()
         Dim lErrors As New List(Of ErrorHandling.GISException)
         Assert.IsFalse(New TopoPoints(TestHost.DataFile("topo.shp"), "Code", "BF", "TB", 4, 2, 10).Validate(lErrors, DEM()))
         Assert.AreEqual({ErrorHandling.GISException.ErrorTypes.CriticalError, ErrorHandling.GISException.ErrorTypes.CriticalError, ErrorHandling.GISException.ErrorTypes.Warning}, lErrors.Select(Function(e) e.ErrorType))
@@ -96,7 +96,7 @@ Public Class GISTests
     End Function
 
     <Test>
-    Public Sub J14_WrapperRunsItsToolAndReportsEmptyArgumentsAndToolErrors()
+    Public Sub WrapperRunsItsToolAndReportsEmptyArgumentsAndToolErrors()
         Dim sIn As String = TestHost.DataFile("topo.shp")
         Dim sOut As String = Path.Combine(TestHost.NewFolder(), "clip.shp")
         GP.Analysis.Analysis.Clip_analysis(sIn, TestHost.DataFile("masks.shp"), sOut)

@@ -8,7 +8,7 @@ Public Class InstallTests
     End Function
 
     <Test>
-    Public Sub J1_InstallFilesEveryClassInItsCategoryAndUninstallRemovesIt()
+    Public Sub InstallFilesEveryClassInItsCategoryAndUninstallRemovesIt()
         TestHost.Install()
         Assert.That(ArcMapHost.Registered(MxCommands.CATID), [Is].SupersetOf(Clsids(Commands)))
         Assert.That(ArcMapHost.Registered(MxCommandBars.CATID), Has.Member(Clsids(HelpMenu.ClassId)(0)))
@@ -31,7 +31,7 @@ Public Class InstallTests
     End Class
 
     <Test>
-    Public Sub J2_HostCreatesTheRegisteredCommandsAndMenuEnabledInArcMap()
+    Public Sub HostCreatesTheRegisteredCommandsAndMenuEnabledInArcMap()
         TestHost.Install()
         ' The extension empties the temporary workspace, and starts with no project when the last one is damaged.
         Dim sLeft As String = Path.Combine(GCDPluggin.GISCode.GP.WorkspaceManager.WorkspacePath, "left.txt")

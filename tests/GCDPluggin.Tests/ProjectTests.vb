@@ -18,7 +18,7 @@ Public Class ProjectTests
     End Sub
 
     <Test>
-    Public Sub J16_ProjectWithARowInEveryTableReadsBackTheSame()
+    Public Sub ProjectWithARowInEveryTableReadsBackTheSame()
         Dim sFolder As String = TestHost.NewFolder()
         ProjectManager.CreateProject(Path.Combine(sFolder, "p.gcd"), "p", "d", sFolder)
         Dim ds As ProjectDS = ProjectManager.ds
@@ -51,7 +51,7 @@ Public Class ProjectTests
     End Sub
 
     <Test>
-    Public Sub J4_NewProjectFormCreatesTheFileAndEnablesTheProjectCommands()
+    Public Sub NewProjectFormCreatesTheFileAndEnablesTheProjectCommands()
         Dim closeCmd As New CloseProjectCmd()
         closeCmd.OnCreate(m_app)
         Assert.IsFalse(closeCmd.Enabled)
@@ -74,7 +74,7 @@ Public Class ProjectTests
     End Sub
 
     <Test>
-    Public Sub J4_NewProjectFormRefusesAnEmptyNameAMissingFolderOrAnExistingProject()
+    Public Sub NewProjectFormRefusesAnEmptyNameAMissingFolderOrAnExistingProject()
         Using frm As New CreateNewProjectForm(m_app)
             frm.Show()
             frm.txtDirectory.Text = TestHost.NewFolder()
@@ -95,7 +95,7 @@ Public Class ProjectTests
     End Sub
 
     <Test>
-    Public Sub J5_CloseProjectClosesItAndDisablesTheProjectCommands()
+    Public Sub CloseProjectClosesItAndDisablesTheProjectCommands()
         Dim sFolder As String = TestHost.NewFolder()
         ProjectManager.CreateProject(Path.Combine(sFolder, "p.gcd"), "p", "", sFolder)
         Dim closeCmd As New CloseProjectCmd()

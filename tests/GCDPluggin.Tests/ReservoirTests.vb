@@ -41,7 +41,7 @@ Public Class ReservoirTests
     End Function
 
     <Test>
-    Public Sub J9_DepthAreaAndVolumeUnderAWaterSurfaceWithTheirErrorRange()
+    Public Sub DepthAreaAndVolumeUnderAWaterSurfaceWithTheirErrorRange()
         Dim analysis As ProjectDS.ReservoirAnalysisRow = Run(10)(0)
         ' Depths 1, 0.5, 2, 1.5, 3, 0.2 on six cells; with the bed 0.1 higher 0.6 less; 0.1 lower, one more cell wet.
         Assert.AreEqual({6, 8.2, 6, 7.6, 7, 8.9}, {analysis.RawArea, analysis.RawVolume, analysis.MinArea, analysis.MinVolume, analysis.MaxArea, analysis.MaxVolume}.Select(Function(f) Math.Round(f, 6)))
@@ -51,7 +51,7 @@ Public Class ReservoirTests
     End Sub
 
     <Test>
-    Public Sub J9_WaterSurfaceBelowEveryCellHoldsNoWater()
+    Public Sub WaterSurfaceBelowEveryCellHoldsNoWater()
         Dim analyses = Run(10, 6)
         Assert.AreEqual({0, 0, 0, 0}, {analyses(1).RawArea, analyses(1).RawVolume, analyses(1).MaxVolume, analyses(1).MeanDepth})
     End Sub

@@ -14,7 +14,7 @@ Public Class SelmeLioTests
     End Function
 
     <Test>
-    Public Sub J15_ChangeDetectionNodeIsRead()
+    Public Sub ChangeDetectionNodeIsRead()
         Dim cd = Parse("<change_detection calculate='true'><error fis='FIS'><input type='Slope'/><input type='pointdensity'/></error>" &
                        "<dod type='probabilistic' threshold='0.9' spatialcoherence='5'/>" &
                        "<budget_segregations><s mask='channel'/><s mask='Tier1ChannelUnits'/></budget_segregations></change_detection>")
@@ -26,7 +26,7 @@ Public Class SelmeLioTests
     End Sub
 
     <Test>
-    Public Sub J15_BadValuesFallBackAndMissingFISSettingsThrow()
+    Public Sub BadValuesFallBackAndMissingFISSettingsThrow()
         Dim cd = Parse("<change_detection calculate='maybe'><error fis='FIS'><input type='slope'/></error>" &
                        "<dod type='minimumlevelofdetection' threshold='1.5' spatialcoherence='-3'/></change_detection>")
         Assert.IsFalse(cd.Calculate)
@@ -53,7 +53,7 @@ Public Class SelmeLioTests
     End Function
 
     <Test>
-    Public Sub J15_ChangeDetectionOfTwoVisitsOnDifferentGrids()
+    Public Sub ChangeDetectionOfTwoVisitsOnDifferentGrids()
         Dim sFolder As String = TestHost.NewFolder()
         ' 2 m of erosion on four cells of the pool (x 3-5, y 1-3) and 2 m of deposition on four of the riffle (y 6-8).
         Dim newVisit = CreateVisit(sFolder, "2012_New", 0, Function(r, c) If(c >= 3 AndAlso c < 5, If(r >= 7 AndAlso r < 9, -2, If(r >= 2 AndAlso r < 4, 2, 0)), 0))
@@ -76,7 +76,7 @@ Public Class SelmeLioTests
     End Sub
 
     <Test>
-    Public Sub J15_FISErrorFromSlopeAndPointDensity()
+    Public Sub FISErrorFromSlopeAndPointDensity()
         Dim sFolder As String = TestHost.NewFolder()
         Dim inputs As New Dictionary(Of String, String) From {
             {"Slope", TestHost.WriteGrid(Path.Combine(sFolder, "slope.asc"), 0, 0, 1, {New Double() {5, 50, -9999}})},
@@ -89,7 +89,7 @@ Public Class SelmeLioTests
     End Sub
 
     <Test>
-    Public Sub J15_BudgetOfEachClassOfTheMask()
+    Public Sub BudgetOfEachClassOfTheMask()
         Dim sFolder As String = TestHost.NewFolder()
         Dim budget As New BudgetSegregation.BudgetClass With {.Mask = TestHost.DataFile("masks.shp"), .Field = "Method", .DoDName = "dod",
             .DODSource = TestHost.WriteGrid(Path.Combine(sFolder, "dod.asc"), 0, 0, 1, {New Double() {-1, 0.5, 2, -0.25}, New Double() {0.5, -0.5, 1, -9999}})}
@@ -104,7 +104,7 @@ Public Class SelmeLioTests
     End Sub
 
     <Test>
-    Public Sub J15_VolumetricErrorAndCharts()
+    Public Sub VolumetricErrorAndCharts()
         Dim sFolder As String = TestHost.NewFolder()
         Dim sDoD As String = TestHost.WriteGrid(Path.Combine(sFolder, "dod.asc"), 0, 0, 2, {New Double() {-1, -9999, 2}, New Double() {0.5, -9999, -9999}, New Double() {-9999, -0.3, -9999}})
         Dim sError As String = TestHost.WriteGrid(Path.Combine(sFolder, "err.asc"), 0, 0, 2, {New Double() {0.2, 0.2, 0.2}, New Double() {0.2, 0.2, 0.2}, New Double() {0.2, 0.4, 0.2}})

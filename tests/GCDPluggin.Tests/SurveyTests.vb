@@ -62,7 +62,7 @@ Public Class SurveyTests
     End Function
 
     <Test>
-    Public Sub J6_SurveyAddedFromARasterHasItsGridAndIsSaved()
+    Public Sub SurveyAddedFromARasterHasItsGridAndIsSaved()
         Dim demRow As ProjectDS.DEMSurveyRow = AddSurvey("Survey2012", {New Double() {1, 2, 3}, New Double() {4, 5, 6}})
         Assert.AreEqual({1.0, 0.0, 0.0, 3.0, 2.0}, {demRow.CellResolution, demRow.ExtentLeft, demRow.ExtentBottom, demRow.ExtentRight, demRow.ExtentTop})
         Assert.AreEqual("Total Station", demRow.SingleMethodType)
@@ -73,7 +73,7 @@ Public Class SurveyTests
     End Sub
 
     <Test>
-    Public Sub J6_SurveyLibraryRefusesWithoutSpatialAnalyst()
+    Public Sub SurveyLibraryRefusesWithoutSpatialAnalyst()
         Dim cmd As New SurveyLibraryCmd()
         cmd.OnCreate(m_app)
         Assert.IsTrue(cmd.Enabled)
@@ -81,7 +81,7 @@ Public Class SurveyTests
     End Sub
 
     <Test>
-    Public Sub J7_UniformErrorOnTheDataCellsAndTheLayerInTheMap()
+    Public Sub UniformErrorOnTheDataCellsAndTheLayerInTheMap()
         Dim demRow = AddSurvey("dem", {New Double() {1, -9999, 3}})
         Dim values = CalculateError(demRow, Sub(frm) frm.grdErrorProperties.Rows(0).Cells("ErrorValue").Value = "0.1")
         Assert.AreEqual({0.1, Double.NaN, 0.1}, values)
@@ -91,13 +91,13 @@ Public Class SurveyTests
     End Sub
 
     <Test>
-    Public Sub J7_EachMethodOfTheMaskGetsItsDefaultError()
+    Public Sub EachMethodOfTheMaskGetsItsDefaultError()
         Dim demRow = AddSurvey("multi", {New Double() {1, 1, 1, 1}, New Double() {1, 1, 1, 1}}, TestHost.DataFile("masks.shp"))
         Assert.AreEqual({0.05, 0.05, 0.08, 0.08, 0.05, 0.05, 0.08, 0.08}, CalculateError(demRow, Sub(frm) Return))
     End Sub
 
     <Test>
-    Public Sub J7_FISOverASlopeSurfaceGivesTheRuleFilesValue()
+    Public Sub FISOverASlopeSurfaceGivesTheRuleFilesValue()
         Dim demRow = AddSurvey("fisdem", {New Double() {1, 1, 1}}, sSurface:="slope")
         Dim values = CalculateError(demRow, Sub(frm)
                                                frm.grdErrorProperties.Rows(0).Cells(0).Value = "SlopeFIS"
@@ -112,7 +112,7 @@ Public Class SurveyTests
     End Sub
 
     <Test>
-    Public Sub J7_AFailedSaveLeavesNoRowsAndTheDialogOpenForARetry()
+    Public Sub AFailedSaveLeavesNoRowsAndTheDialogOpenForARetry()
         Dim demRow = AddSurvey("retry", {New Double() {1, 2}})
         ' A folder in the project file's place makes the save fail.
         File.Delete(ProjectManager.FilePath)
@@ -130,7 +130,7 @@ Public Class SurveyTests
     End Sub
 
     <Test>
-    Public Sub J7_ErrorSurfaceNamesAreUniquePerSurveyAndOnDisk()
+    Public Sub ErrorSurfaceNamesAreUniquePerSurveyAndOnDisk()
         Dim demA = AddSurvey("A", {New Double() {1}})
         Dim demB = AddSurvey("B", {New Double() {1}})
         Dim uniform = ProjectManager.ds.ErrorSurface.AddErrorSurfaceRow("Uniform", "Uniform Error", "", demA)
@@ -144,7 +144,7 @@ Public Class SurveyTests
     End Sub
 
     <Test>
-    Public Sub J7_MalformedFISFileIsRefusedAndAMissingLibraryIsEmpty()
+    Public Sub MalformedFISFileIsRefusedAndAMissingLibraryIsEmpty()
         Dim sFIS As String = Path.Combine(TestHost.NewFolder(), "bad.fis")
         File.WriteAllText(sFIS, File.ReadAllText(TestHost.DataFile("slope.fis")).Replace("'trapmf',[0 0 10 20]", "'bellmf',[0 0 10 20]"))
         Dim ex As Exception = Assert.Catch(Sub() Call New GCDPluggin.GISCode.GCD.ESSAFISClass().parseFile(sFIS))
