@@ -84,9 +84,9 @@ Public NotInheritable Class AboutCmd
 
     Public Overrides Sub OnClick()
 
-        Dim rAF As New AboutForm
-        rAF.ShowDialog()
-        rAF.Dispose()
+        Dim frmAbout As New AboutForm
+        frmAbout.ShowDialog()
+        frmAbout.Dispose()
 
     End Sub
 

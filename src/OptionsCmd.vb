@@ -110,9 +110,9 @@ Public NotInheritable Class OptionsCmd
     ''' Summary of OnClick()
     ''' </summary>
     Public Overrides Sub OnClick()
-    Dim OptionsForm As New OptionsForm(m_pArcMap)
+    Dim frmOptions As New OptionsForm(m_pArcMap)
     ' The dialog is modal, so ArcMap waits here until it closes.
-    OptionsForm.ShowDialog()
-    OptionsForm.Dispose()
+    frmOptions.ShowDialog()
+    frmOptions.Dispose()
     End Sub
 End Class

@@ -97,10 +97,10 @@ Public NotInheritable Class ReservoirCmd
 
     Public Overrides Sub OnClick()
         'create the form
-        Dim reservoirForm As New ReservoirForm2(m_application)
+        Dim frmReservoir As New ReservoirForm2(m_application)
         ' A new modal form is built on every click, and OnClick waits until it closes.
-        reservoirForm.ShowDialog()
-        reservoirForm.Dispose()
+        frmReservoir.ShowDialog()
+        frmReservoir.Dispose()
     End Sub
 
     Public Overloads Overrides ReadOnly Property Enabled() As Boolean
